@@ -397,4 +397,12 @@ Partial Public Class Form1
         Tab1.SelectedIndex = 5
     End Sub
 
+    Private Sub disall1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles disall1.Click
+        On Error Resume Next
+        ' Every entry becomes "Disabled". Replacing the word keeps a " (LOCKED)" mark in place.
+        For Each blackitem As ListViewItem In Blacklist1.Items
+            blackitem.SubItems(2).Text = blackitem.SubItems(2).Text.Replace("Enabled", "Disabled")
+        Next
+    End Sub
+
 End Class

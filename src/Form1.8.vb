@@ -624,6 +624,11 @@ Partial Public Class Form1
     ''' BalloonTipClicked reads.
     ''' </summary>
     Private Sub Icon1_BalloonTipClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Icon1.BalloonTipClosed
+        ' On Mono, ShowBalloonTip closes the balloon still open and so raises this event again
+        ' inside the call; the flag ends that loop after one level.
+        Static showing As Boolean
+        If showing Then Exit Sub
+        showing = True
         Try
             If logs1.Items.Count = 1 Then
                 Dim itemsz As ListViewItem = logs1.Items(0)
@@ -640,6 +645,7 @@ Partial Public Class Form1
         Catch ex As Exception
 
         End Try
+        showing = False
     End Sub
 
     ''' <summary>
