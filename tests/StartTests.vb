@@ -1,0 +1,18 @@
+<TestFixture>
+Public Class StartTests
+    <Test>
+    Public Sub FirstStartListsProcessesWithoutMessageBox()
+        Dim p = Child()
+        Answer(MsgBoxResult.Ok)
+        Dim f = Start()
+        Try
+            Assert.AreEqual(0, Boxes)
+            Dim row = f.prcs1.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.SubItems(1).Text = p.Id.ToString)
+            Assert.IsNotNull(row)
+            Assert.AreEqual("sleep", row.Text)
+        Finally
+            f.Close()
+            p.Kill()
+        End Try
+    End Sub
+End Class
