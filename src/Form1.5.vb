@@ -59,7 +59,7 @@ Partial Public Class Form1
                 tree1.Nodes(3).Nodes(1).Text = "Copy-Rights : " & thrd.MainModule.FileVersionInfo.LegalCopyright
                 tree1.Nodes(3).Nodes(2).Text = "Trade Marks : " & thrd.MainModule.FileVersionInfo.LegalTrademarks
                 tree1.Nodes(3).Nodes(3).Text = "Comments : " & thrd.MainModule.FileVersionInfo.Comments
-                tree1.Nodes(3).Nodes(4).Text = "Discription : " & thrd.MainModule.FileVersionInfo.CompanyName
+                tree1.Nodes(3).Nodes(4).Text = "Company : " & thrd.MainModule.FileVersionInfo.CompanyName
 
                 ' 1048576 is 1024 * 1024. Integer division truncates, so 5,242,879 bytes shows 4
                 ' MB.
@@ -255,7 +255,7 @@ Partial Public Class Form1
     ''' Rebuilds prcs1 from the last process in the array to the first, so rows appear in reverse
     ''' order.
     ''' </summary>
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
         On Error Resume Next
 
         prcs1.Items.Clear()
@@ -334,7 +334,7 @@ Partial Public Class Form1
     ''' The process is chosen by name, not Id, so Label1.Tag must be set before Button1_Click reads
     ''' it.
     ''' </summary>
-    Private Sub prcs1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub prcs1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prcs1.DoubleClick
         Try
             Label1.Text = "For [ " & prcs1.SelectedItems.Item(0).Text & " ]"
             Label1.Tag = prcs1.SelectedItems.Item(0).Text

@@ -6,7 +6,7 @@ Imports System.io
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer3_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer3.Tick
         ' Any property that throws, such as MainModule on a process that cannot be opened or one
         ' that has just exited, skips only that line. The node keeps its old text and the rest of
         ' the tick still runs.
@@ -159,7 +159,7 @@ Partial Public Class Form1
                 If prtbar1.Value > 66 Then
                     prtbar2.BackColor = Color.Red
                 End If
-                If prtbar1.Value < 66 And membar1.Value > 33 Then
+                If prtbar1.Value < 66 And prtbar1.Value > 33 Then
                     prtbar2.BackColor = Color.Yellow
                 End If
                 If prtbar1.Value < 33 Then
@@ -172,7 +172,7 @@ Partial Public Class Form1
     End Sub
 
 #Region "Checking For Coherency Between Both Of the Lists."
-    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer4.Tick
         Dim bntask As Integer
         Try
             Dim taska As Integer = 0
@@ -194,8 +194,9 @@ Partial Public Class Form1
         Catch exx As Exception
             Try
                 ' Only the row at the index reached before the failing lookup is removed, so at
-                ' most one exited process is dropped per tick.
-                prcs1.Items(index1.Text).Remove()
+                ' most one exited process is dropped per tick. The text is made an Integer, since a
+                ' String would look the row up by its key instead of its index.
+                prcs1.Items(CInt(index1.Text)).Remove()
                 bntask = 0
                 While True
                     ' Column 3 of the window list holds the owning process ID. After a removal the

@@ -146,6 +146,51 @@ Partial Public Class Form1
         End Try
     End Sub
 
+    Private Sub prioritylist2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prioritylist2.SelectedIndexChanged
+        Try
+            ' The thread is found by the Id in the selected list2 row, as boost2_CheckedChanged finds it.
+            Dim thejobs As Process = Process.GetProcessById(ComboBox1.Tag)
+            Dim filterzz As Integer = list2.SelectedItems(0).Text
+            For Each thethjob As ProcessThread In thejobs.Threads
+                If thethjob.Id = filterzz Then
+                    thethjob.PriorityLevel = [Enum].Parse(GetType(ThreadPriorityLevel), prioritylist2.Text)
+                    list2.SelectedItems(0).SubItems(3).Text = thethjob.PriorityLevel.ToString
+                    Exit Sub
+                End If
+            Next
+            MsgBox("There was an error while trying to modify the selected thread", MsgBoxStyle.Critical, "Error !")
+        Catch ex As Exception
+            MsgBox("There was an error while trying to modify the selected thread", MsgBoxStyle.Critical, "Error !")
+        End Try
+    End Sub
+
+    Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
+        ' The labels under the module list show the selected module's file and version.
+        If List1.SelectedItems.Count <> 0 Then
+            info1.Text = List1.SelectedItems(0).SubItems(1).Text
+            info2.Text = "Version : " & List1.SelectedItems(0).SubItems(2).Text
+        End If
+    End Sub
+
+    Private Sub Tab1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tab1.SelectedIndexChanged
+        ' The module and thread lists are reloaded when the details page is shown. Button4_Click
+        ' only appends, so they are emptied first.
+        If Tab1.SelectedIndex = 2 Then
+            List1.Items.Clear()
+            list2.Items.Clear()
+            Button4_Click(sender, e)
+        End If
+    End Sub
+
+    Private Sub Timer8_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer8.Tick
+        removethreads()
+    End Sub
+
+    Private Sub Timer9_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer9.Tick
+        ' Once the shown process has exited, its details are cleared from the tree.
+        If exited1.Visible Then cleartree()
+    End Sub
+
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' On Error Resume Next makes any failure in the toggle leave the panel as it was, with no
         ' message.
@@ -162,7 +207,7 @@ Partial Public Class Form1
     ''' Column 3 of the app1 row holds the PID. MainModule throws for processes this one cannot
     ''' open, which falls through to "N\A" with no icon.
     ''' </summary>
-    Private Sub app1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub app1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles app1.SelectedIndexChanged
         Try
             Label1.Text = app1.SelectedItems(0).Text
             Dim appthpid As Process = Process.GetProcessById(app1.SelectedItems(0).SubItems(3).Text)
@@ -174,7 +219,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub MenuItem18_Click(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub MenuItem18_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItem18.Click, List1.DoubleClick
         Try
             Dim path As String = List1.SelectedItems(0).SubItems(1).Text
             ' The path is wrapped in quotes so that folders with spaces reach explorer as a single
@@ -692,7 +737,7 @@ Partial Public Class Form1
     ''' <summary>
     ''' Delete does the same as MenuItem7.
     ''' </summary>
-    Private Sub prcs1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub prcs1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles prcs1.KeyDown
         If e.KeyCode = Keys.Delete Then
             MenuItem7_Click(sender, e)
         End If

@@ -58,7 +58,7 @@ Partial Public Class Form1
     End Sub
 
 #Region "Double Click Events and Popup Menus in the Process Manager !"
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
         Dim thpr, prhere, thpf As Integer
         Try
             ' Column 3 of the application list holds the PID, and assigning it to an Integer
@@ -85,7 +85,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Try
             Dim umpfu As Integer
             ' A failure to read the selection is ignored silently. Only a failure of Kill itself
@@ -100,7 +100,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Dim thatid, umpi, prvtu As Integer
         Dim umuntxx As Process
         Try
@@ -120,8 +120,8 @@ Partial Public Class Form1
                         Catch ex3 As Exception
                             ' A PID that can no longer be opened has its row dropped and the tick
                             ' ends there. Rows after it wait for the next tick.
-                            prcs1.Items(thatid).Remove()
                             app1.Tag = prcs1.Items(thatid).SubItems(1).Text
+                            prcs1.Items(thatid).Remove()
                             appremove()
                             Exit Sub
                         End Try
@@ -352,7 +352,7 @@ Partial Public Class Form1
         End Try
     End Sub
 
-    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         On Error Resume Next
         Dim idy As String
         Dim uifaur As Integer
@@ -379,7 +379,7 @@ Partial Public Class Form1
         Loop
     End Sub
 
-    Private Sub exe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub exe1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exe1.Click
         On Error Resume Next
         ' ComboBox1.Tag holds the PID of the process shown in the detail view; 0 and 4 are Idle
         ' and System.
@@ -391,14 +391,14 @@ Partial Public Class Form1
             iprfn = ipr.MainModule.FileName
 
             Dim diff As Integer
-            ' The scan walks back from the end of the path to the last backslash.
+            ' The scan walks back from the end of the path to the last directory separator ("\" on Windows).
             diff = iprfn.Length - 1
             Dim tprics As String
             Do
                 If Not ipr.ProcessName = "crcss" And Not ipr.ProcessName = "winlogon" Then
                     tprics = iprfn(diff)
-                    If tprics = "\" Then
-                        ' Everything after the backslash is cut and the backslash itself is kept,
+                    If tprics = IO.Path.DirectorySeparatorChar Then
+                        ' Everything after the separator is cut and the separator itself is kept,
                         ' so "C:\Apps\tool.exe" becomes "C:\Apps\".
                         iprfn = iprfn.Remove(diff + 1, iprfn.Length - 1 - diff)
                         Shell("explorer " & iprfn, AppWinStyle.NormalFocus)
@@ -409,7 +409,7 @@ Partial Public Class Form1
                     End If
                 Else
                     tprics = iprfn(diff)
-                    If tprics = "\" Then
+                    If tprics = IO.Path.DirectorySeparatorChar Then
                         iprfn = iprfn.Remove(diff + 1, iprfn.Length - 1 - diff)
                         ' For crcss and winlogon the first four characters of the path are also
                         ' dropped before Explorer is opened.
@@ -428,7 +428,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub kill1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub kill1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kill1.Click
         Dim trrrr As Diagnostics.Process
         trrrr = Process.GetProcessById(ComboBox1.Tag)
         Try
@@ -447,12 +447,12 @@ Partial Public Class Form1
 #End Region
 
 #Region "Popu-Menu Events in the Process Manager !"
-    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem11.Click
         On Error Resume Next
         prcs1_DoubleClick(sender, e)
     End Sub
 
-    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
         Dim trrrr As Diagnostics.Process
         Try
             trrrr = Process.GetProcessById(prcs1.SelectedItems(0).SubItems(1).Text)
@@ -467,7 +467,7 @@ Partial Public Class Form1
             MsgBox("There was an error while trying to terminate the process", MsgBoxStyle.Critical)
         End Try
     End Sub
-    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem6.Click
         On Error Resume Next
         Dim idy As String
         ' Column 1 of List1 holds a file path, which is trimmed to its folder the same way as in
@@ -479,7 +479,7 @@ Partial Public Class Form1
         Dim tprics As String
         Do
             tprics = idy(diff)
-            If tprics = "\" Then
+            If tprics = IO.Path.DirectorySeparatorChar Then
                 idy = idy.Remove(diff + 1, idy.Length - 1 - diff)
                 Shell("explorer " & idy, AppWinStyle.NormalFocus)
                 Exit Do
@@ -489,11 +489,11 @@ Partial Public Class Form1
             End If
         Loop
     End Sub
-    Private Sub app1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub app1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles app1.DoubleClick
         On Error Resume Next
         MenuItem1_Click(sender, e)
     End Sub
-    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
         Dim processid As Integer
         Try
             processid = prcs1.SelectedItems(0).SubItems(1).Text
@@ -510,7 +510,7 @@ Partial Public Class Form1
             End Try
         End Try
     End Sub
-    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MenuItem9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem9.Click
         On Error Resume Next
         ' The PID text is compared with 0 and 4 through implicit numeric conversion.
         If prcs1.SelectedItems(0).SubItems(1).Text <> 0 And prcs1.SelectedItems(0).SubItems(1).Text <> 4 Then
@@ -526,7 +526,7 @@ Partial Public Class Form1
             Do
                 If Not ipr.ProcessName = "crcss" And Not ipr.ProcessName = "winlogon" Then
                     tprics = iprfn(diff)
-                    If tprics = "\" Then
+                    If tprics = IO.Path.DirectorySeparatorChar Then
                         iprfn = iprfn.Remove(diff + 1, iprfn.Length - 1 - diff)
                         Shell("explorer " & iprfn, AppWinStyle.NormalFocus)
                         Exit Do
@@ -536,7 +536,7 @@ Partial Public Class Form1
                     End If
                 Else
                     tprics = iprfn(diff)
-                    If tprics = "\" Then
+                    If tprics = IO.Path.DirectorySeparatorChar Then
                         iprfn = iprfn.Remove(diff + 1, iprfn.Length - 1 - diff)
                         iprfn = iprfn.Remove(0, 4)
                         Shell("explorer " & iprfn, AppWinStyle.NormalFocus)
@@ -552,7 +552,7 @@ Partial Public Class Form1
             MsgBox("This option is not available for processes 'Idle' and 'System'", MsgBoxStyle.Information, "Error !")
         End If
     End Sub
-    Private Sub prcs1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub prcs1_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles prcs1.ColumnClick
         On Error Resume Next
         ' Sorting is set to None again after the sort so rows added later are not re-sorted. The
         ' sort always uses the item text, whichever column was clicked.

@@ -5,6 +5,7 @@ Imports System.Reflection
 ''' </summary>
 Module Helper
     Public Boxes As Integer
+    Public LastBox As String
     Private reply As MsgBoxResult
     Private WithEvents answerer As New System.Windows.Forms.Timer With {.Interval = 200}
 
@@ -16,6 +17,7 @@ Module Helper
                 reg.DeleteSubKeyTree(k)
             Next
         End If
+        Answer(MsgBoxResult.Ok)
         Dim f As New Form1()
         f.Show()
         Application.DoEvents()
@@ -36,6 +38,7 @@ Module Helper
         For Each f As Form In Application.OpenForms
             If f.GetType().Name.Contains("MessageBox") Then
                 Boxes += 1
+                LastBox = f.Controls.Cast(Of Control).Aggregate("", Function(s, c) s & c.Text & " ")
                 f.DialogResult = reply
                 Exit For
             End If
@@ -51,8 +54,32 @@ Module Helper
         c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
     End Sub
 
-    Function Child(Optional args As String = "300") As Process
-        Return Process.Start("sleep", args)
+    ''' <summary>A process of this test run's own: a copy of sleep named pmchild, so that no other process shares its name.</summary>
+    Function Child() As Process
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "pmchild")
+        If Not IO.File.Exists(path) Then
+            IO.File.Copy("/bin/sleep", path)
+            Process.Start("chmod", "+x " & path).WaitForExit()
+        End If
+        Return Process.Start(path, "300")
+    End Function
+
+    ''' <summary>The row of lv whose column col holds the PID, or Nothing.</summary>
+    Function Row(lv As ListView, p As Process, Optional col As Integer = 1) As ListViewItem
+        Return lv.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.SubItems.Count > col AndAlso i.SubItems(col).Text = p.Id.ToString)
+    End Function
+
+    Sub Choose(lv As ListView, item As ListViewItem)
+        lv.SelectedItems.Clear()
+        item.Selected = True
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Points the stand-ins' record at a new file and returns its path.</summary>
+    Function StubLog() As String
+        Dim path = IO.Path.GetTempFileName()
+        Environment.SetEnvironmentVariable("STUBS_LOG", path)
+        Return path
     End Function
 
     Sub Pump(Optional ms As Integer = 300)

@@ -3,13 +3,12 @@ Public Class StartTests
     <Test>
     Public Sub FirstStartListsProcessesWithoutMessageBox()
         Dim p = Child()
-        Answer(MsgBoxResult.Ok)
         Dim f = Start()
         Try
             Assert.AreEqual(0, Boxes)
             Dim row = f.prcs1.Items.Cast(Of ListViewItem).FirstOrDefault(Function(i) i.SubItems(1).Text = p.Id.ToString)
             Assert.IsNotNull(row)
-            Assert.AreEqual("sleep", row.Text)
+            Assert.AreEqual("pmchild", row.Text)
         Finally
             f.Close()
             p.Kill()
