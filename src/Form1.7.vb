@@ -309,9 +309,9 @@ Partial Public Class Form1
         addpanel1.Tag = 0
     End Sub
 
-    Private Sub addcancel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub addcancel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addcancel1.Click
         On Error Resume Next
-        processname1.Text = Nothing
+        addprcsname1.Text = Nothing
         addpanel1.Hide()
         TabPage6.Enabled = True
         Tab1.Enabled = True
@@ -327,7 +327,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub adddone1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub adddone1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles adddone1.Click
         Try
             ' At least one of name, title, state or company must be filled. Empty fields are then
             ' stored as "-".
@@ -396,6 +396,57 @@ Partial Public Class Form1
         Call addblack1_Click(sender, e)
         addpanel1.Tag = 2
         Tab1.SelectedIndex = 5
+    End Sub
+
+    Private Sub rem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rem1.Click, MenuItem15.Click
+        Try
+            ' The entry goes with its filenumber1 row, and a lock it holds is closed first.
+            Dim index As Integer = Blacklist1.SelectedIndices.Item(0)
+            If filenumber1.Items(index).ToString <> "-" Then FileSystem.FileClose(filenumber1.Items(index))
+            filenumber1.Items.RemoveAt(index)
+            Blacklist1.Items.RemoveAt(index)
+        Catch ex As Exception
+            MsgBox("Please Select a Black Process From The List and Try Again.", MsgBoxStyle.Critical, "Error !")
+        End Try
+    End Sub
+
+    Private Sub clear1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clear1.Click, MenuItem16.Click
+        On Error Resume Next
+        For Each filenumber As Object In filenumber1.Items
+            If filenumber.ToString <> "-" Then FileSystem.FileClose(filenumber)
+        Next
+        filenumber1.Items.Clear()
+        Blacklist1.Items.Clear()
+    End Sub
+
+    Private Sub Blacklist1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Blacklist1.SelectedIndexChanged
+        ' unlock1_Click takes its mode from the caption and the open file number from the Tag.
+        If Blacklist1.SelectedIndices.Count <> 0 Then
+            Dim index As Integer = Blacklist1.SelectedIndices.Item(0)
+            If Blacklist1.Items(index).SubItems(2).Text.EndsWith("(LOCKED)") Then unlock1.Text = "Unlock" Else unlock1.Text = "Lock"
+            unlock1.Tag = filenumber1.Items(index)
+        End If
+    End Sub
+
+    Private Sub Timer5_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer5.Tick
+        ' Ends the running processes of every enabled entry. Disabled entries are left alone.
+        For Each blackitem As ListViewItem In Blacklist1.Items
+            If blackitem.SubItems(2).Text = "Enabled" Or blackitem.SubItems(2).Text = "Enabled (LOCKED)" Then
+                For Each blackprocess As Process In Process.GetProcessesByName(blackitem.Text)
+                    Try
+                        If optnotter1.Checked Then
+                            logs1.Items.Add(blackprocess.ProcessName)
+                            logs1.Items(logs1.Items.Count - 1).SubItems.Add("- Black Process" & vbCr & "Terminating This Process ...")
+                            logs1.Items(logs1.Items.Count - 1).SubItems.Add("0")
+                        End If
+                        blackprocess.Kill()
+                        blackitem.SubItems(3).Text = CInt(blackitem.SubItems(3).Text) + 1
+                        blackitem.SubItems(4).Text = Now.ToLongTimeString
+                    Catch ex As Exception
+                    End Try
+                Next
+            End If
+        Next
     End Sub
 
     Private Sub disall1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles disall1.Click

@@ -565,12 +565,12 @@ Partial Public Class Form1
         Timer9.Enabled = True
     End Sub
 
-    Private Sub DisableBlackProcessesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DisableBlackProcessesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DisableBlackProcessesToolStripMenuItem.Click
         On Error Resume Next
         disall1_Click(sender, e)
     End Sub
 
-    Private Sub NotifyBeforeTerminationBlackProcessesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NotifyBeforeTerminationBlackProcessesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NotifyBeforeTerminationBlackProcessesToolStripMenuItem.Click
         If NotifyBeforeTerminationBlackProcessesToolStripMenuItem.Checked = True Then
             optnotter1.Checked = True
         Else

@@ -58,7 +58,7 @@ Partial Public Class Form1
                 Dim filenumber As Integer = unlock1.Tag
                 ' Closing the file number releases the lock taken in the Else branch.
                 FileSystem.FileClose(filenumber)
-                filenumber1.Items(filenumber1.Items.Count - 1) = "-"
+                filenumber1.Items(index) = "-"
                 ' The " (LOCKED)" suffix marks the status column. It is stripped only from
                 ' "Enabled" and "Disabled".
                 If Blacklist1.Items(index).SubItems(2).Text = "Enabled (LOCKED)" Then Blacklist1.Items(index).SubItems(2).Text = "Enabled"
@@ -73,14 +73,15 @@ Partial Public Class Form1
                 ' OpenShare.LockReadWrite denies other openers read and write access to the
                 ' executable for as long as this file number stays open.
                 FileSystem.FileOpen(filen, Blacklist1.Items(index).SubItems(1).Text, OpenMode.Random, OpenAccess.ReadWrite, OpenShare.LockReadWrite)
-                ' The last item of filenumber1 holds the open file number, or "-" after unlocking.
-                filenumber1.Items(filenumber1.Items.Count - 1) = filen
+                ' The entry's own row of filenumber1 holds the open file number, or "-" after unlocking.
+                filenumber1.Items(index) = filen
                 If Blacklist1.Items(index).SubItems(2).Text = "Enabled" Then Blacklist1.Items(index).SubItems(2).Text = "Enabled (LOCKED)"
                 If Blacklist1.Items(index).SubItems(2).Text = "Disabled" Then Blacklist1.Items(index).SubItems(2).Text = "Disabled (LOCKED)"
             Catch ex As Exception
                 MsgBox("The Following Error occurred while trying to Lock the Process ..." & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Error !")
             End Try
         End If
+        Blacklist1_SelectedIndexChanged(sender, e)
     End Sub
 
     Private Sub optlock1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optlock1.CheckedChanged
