@@ -504,7 +504,7 @@ Partial Public Class Form1
         movebtn1.Tag = ""
     End Sub
 
-    Private Sub taskdomain1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub taskdomain1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles taskdomain1.SelectedIndexChanged
         ' Indexes 2, 7 and 13 cannot stay selected and fall back to index 0.
         If taskdomain1.SelectedIndex = 2 Or taskdomain1.SelectedIndex = 7 Or taskdomain1.SelectedIndex = 13 Then
             taskdomain1.SelectedIndex = 0
@@ -523,6 +523,100 @@ Partial Public Class Form1
             taskcom1.Enabled = True
             Button2.Enabled = True
         End If
+    End Sub
+
+    Private Sub addtask1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles addtask1.Click
+        ' The system-wide types hold "-" as their process; the process types need a name.
+        If taskdomain1.Text = "" Or addprcsname2.Text = "" Then
+            MsgBox("Please Choose a Task and a Process and Try Again.", MsgBoxStyle.Critical, "Error !")
+            Exit Sub
+        End If
+        If taskcom1.Text = Nothing Then taskcom1.Text = "-"
+        ' Columns: 0 task, 1 time, 2 process, 3 command, 4 Enabled/Disabled.
+        Tasklist1.Items.Add(taskdomain1.Text)
+        Tasklist1.Items(Tasklist1.Items.Count - 1).SubItems.Add(timedomain.Value.ToString("yyyy-MM-dd HH:mm"))
+        Tasklist1.Items(Tasklist1.Items.Count - 1).SubItems.Add(addprcsname2.Text)
+        Tasklist1.Items(Tasklist1.Items.Count - 1).SubItems.Add(taskcom1.Text)
+        Tasklist1.Items(Tasklist1.Items.Count - 1).SubItems.Add("Enabled")
+        clear2.Enabled = True
+    End Sub
+
+    Private Sub rem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles rem2.Click, MenuItem23.Click
+        Try
+            Tasklist1.SelectedItems(0).Remove()
+        Catch ex As Exception
+            MsgBox("Please Select a Task From The List and Try Again.", MsgBoxStyle.Critical, "Error !")
+        End Try
+    End Sub
+
+    Private Sub clear2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles clear2.Click, MenuItem25.Click
+        Tasklist1.Items.Clear()
+    End Sub
+
+    Private Sub endis2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles endis2.Click
+        Try
+            If Tasklist1.SelectedItems(0).SubItems(4).Text = "Enabled" Then
+                Tasklist1.SelectedItems(0).SubItems(4).Text = "Disabled"
+            Else
+                Tasklist1.SelectedItems(0).SubItems(4).Text = "Enabled"
+            End If
+        Catch ex As Exception
+            MsgBox("Please Select a Task From The List and Try Again.", MsgBoxStyle.Critical, "Error !")
+        End Try
+    End Sub
+
+    Private Sub Tasklist1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tasklist1.SelectedIndexChanged
+        If Tasklist1.SelectedItems.Count <> 0 Then
+            rem2.Enabled = True
+            clear2.Enabled = True
+            endis2.Enabled = True
+        End If
+    End Sub
+
+    Private Sub Timer7_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer7.Tick
+        ' A due task is marked "Done" before it runs, so it is performed once, and a No skips it for good.
+        For Each taskitem As ListViewItem In Tasklist1.Items
+            Try
+                If taskitem.SubItems(4).Text = "Enabled" AndAlso CDate(taskitem.SubItems(1).Text) <= Now Then
+                    taskitem.SubItems(4).Text = "Done"
+                    If taskcon1.Checked Then
+                        If MsgBox("Process Manager is Scheduled To Perform a Task ..." & Chr(13) & Chr(13) & taskitem.Text & " : " & taskitem.SubItems(2).Text & Chr(13) & Chr(13) & "Do You Want To Perform It Now ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm !") = MsgBoxResult.No Then Continue For
+                    End If
+                    Dim taskprocess As String = taskitem.SubItems(2).Text
+                    Dim taskcommand As String = taskitem.SubItems(3).Text
+                    Select Case taskitem.Text
+                        Case "End Process"
+                            For Each taskp As Process In Process.GetProcessesByName(taskprocess)
+                                taskp.Kill()
+                            Next
+                        Case "Start Process"
+                            If taskcommand = "-" Then taskcommand = ""
+                            Process.Start(taskprocess, taskcommand)
+                        Case "Shutdown System"
+                            logs1.Items.Add("Shutdown System")
+                            logs1.Items(logs1.Items.Count - 1).SubItems.Add("The System Will Shut Down In 60 Seconds ..." & vbCr & "- Click Here To Abort")
+                            logs1.Items(logs1.Items.Count - 1).SubItems.Add("SHUTDOWN")
+                            Shell("shutdown -s -t 60", AppWinStyle.Hide)
+                        Case "Restart System"
+                            Shell("shutdown -r -t 0", AppWinStyle.Hide)
+                        Case "Logoff User"
+                            Shell("shutdown -l", AppWinStyle.Hide)
+                        Case "Close Process Manager"
+                            ToolStripMenuItem3_Click(sender, e)
+                        Case "Suspend System"
+                            Application.SetSuspendState(PowerState.Suspend, False, False)
+                        Case "Hibernate System"
+                            Application.SetSuspendState(PowerState.Hibernate, False, False)
+                        Case Else
+                            ' "Priority Idle" to "Priority High" set the priority class of the named process.
+                            For Each taskp As Process In Process.GetProcessesByName(taskprocess)
+                                taskp.PriorityClass = [Enum].Parse(GetType(ProcessPriorityClass), taskitem.Text.Substring(9))
+                            Next
+                    End Select
+                End If
+            Catch ex As Exception
+            End Try
+        Next
     End Sub
 
     ''' <summary>
@@ -582,7 +676,7 @@ Partial Public Class Form1
     ''' Assigning a Checked value that is already set raises no CheckedChanged, so mirroring between
     ''' the menu and the checkbox stops after one round.
     ''' </summary>
-    Private Sub ConfirmBeforePerformingTasksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ConfirmBeforePerformingTasksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfirmBeforePerformingTasksToolStripMenuItem.Click
         If ConfirmBeforePerformingTasksToolStripMenuItem.Checked = True Then
             taskcon1.Checked = True
         Else

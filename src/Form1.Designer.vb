@@ -2185,6 +2185,7 @@ Partial Class Form1
         Me.timedomain.Format = System.Windows.Forms.DateTimePickerFormat.Custom
         Me.timedomain.Location = New System.Drawing.Point(374, 26)
         Me.timedomain.Name = "timedomain"
+        Me.timedomain.ShowUpDown = True
         Me.timedomain.Size = New System.Drawing.Size(160, 20)
         Me.timedomain.TabIndex = 4
         '
