@@ -404,7 +404,7 @@ Partial Public Class Form1
     End Sub
 
 
-    Private Sub PerformAutomaticProcessManagementToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PerformAutomaticProcessManagementToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PerformAutomaticProcessManagementToolStripMenuItem.Click
         performapm()
     End Sub
 

@@ -902,13 +902,13 @@ Partial Class Form1
         '
         Me.option106.CheckOnClick = True
         Me.option106.Name = "option106"
-        Me.option106.Text = "Option 106"
+        Me.option106.Text = "Use Exclusion Options"
         '
         'option1060
         '
         Me.option1060.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.option1061, Me.option1062, Me.option1063, Me.option1064, Me.ToolStripSeparator9, Me.option1065})
         Me.option1060.Name = "option1060"
-        Me.option1060.Text = "Option 1060"
+        Me.option1060.Text = "Exclusion Options"
         '
         'AutomaticAPMDisablingToolStripMenuItem
         '

@@ -54,9 +54,9 @@ Module Helper
         c.GetType().GetMethod("On" & name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {If(e, EventArgs.Empty)})
     End Sub
 
-    ''' <summary>A process of this test run's own: a copy of sleep named pmchild, so that no other process shares its name.</summary>
-    Function Child() As Process
-        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), "pmchild")
+    ''' <summary>A process of this test run's own: a copy of sleep under a name that no other process has.</summary>
+    Function Child(Optional name As String = "pmchild") As Process
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), name)
         If Not IO.File.Exists(path) Then
             IO.File.Copy("/bin/sleep", path)
             Process.Start("chmod", "+x " & path).WaitForExit()
