@@ -235,7 +235,7 @@ Partial Public Class Form1
     ''' The refresh timers are stopped while the window is hidden or minimized. Form1_Resize, the
     ''' tray double-click and ToolStripMenuItem1 start them again.
     ''' </summary>
-    Private Sub minbtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub minbtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles minbtn1.Click
         Timer2.Enabled = False
         Timer3.Enabled = False
         Timer4.Enabled = False
@@ -276,7 +276,7 @@ Partial Public Class Form1
     ''' Settings are saved before the prompt, so they are written even when the user minimizes
     ''' instead of closing.
     ''' </summary>
-    Private Sub exitbtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub exitbtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exitbtn1.Click
         savesettings()
         Icon1.Visible = False
         If option9.Checked = False Then
@@ -459,8 +459,8 @@ Partial Public Class Form1
             myreg.SetValue("OPT104", strsave)
             strsave = option105.Checked
             myreg.SetValue("OPT105", strsave)
-            strsave = option1061.Checked
-            myreg.SetValue("OPT1061", strsave)
+            strsave = option106.Checked
+            myreg.SetValue("OPT106", strsave)
             strsave = option1061.Checked
             myreg.SetValue("OPT1061", strsave)
             strsave = option1062.Checked
@@ -483,11 +483,11 @@ Partial Public Class Form1
     ''' <summary>
     ''' The Tag is "1" only while the button is held, which lets MouseMove drag the form.
     ''' </summary>
-    Private Sub movebtn1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub movebtn1_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles movebtn1.MouseDown
         movebtn1.Tag = "1"
     End Sub
 
-    Private Sub movebtn1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub movebtn1_MouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles movebtn1.MouseMove
         If movebtn1.Tag = "1" Then
             Dim thelocationpresets As System.Drawing.PointF
             ' Places the form so the cursor stays 10 pixels inside the button. For example, with
@@ -500,7 +500,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub movebtn1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub movebtn1_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles movebtn1.MouseUp
         movebtn1.Tag = ""
     End Sub
 
@@ -632,7 +632,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub option6_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub option6_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles option6.CheckedChanged
         If option6.Checked = True Then
             Icon1.Visible = True
         Else
@@ -640,7 +640,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub option5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub option5_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles option5.CheckedChanged
         If option5.Checked = True Then
             Me.ShowInTaskbar = True
         Else
@@ -648,7 +648,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         Me.WindowState = FormWindowState.Normal
         Me.Show()
         Me.BringToFront()
@@ -684,7 +684,23 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub settingsbtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub startupintg1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles startupintg1.Click
+        ' The copy in the Startup folder is named as Form1_Load looks for it.
+        Dim startupfile As String = Environment.GetFolderPath(Environment.SpecialFolder.Startup) & "\" & (Process.GetCurrentProcess.ProcessName & ".exe").ToLower
+        Try
+            If startupintg1.Text = "Integrate" Then
+                FileSystem.FileCopy(Application.ExecutablePath, startupfile)
+                startupintg1.Text = "Disintegrate"
+            Else
+                FileSystem.Kill(startupfile)
+                startupintg1.Text = "Integrate"
+            End If
+        Catch ex As Exception
+            MsgBox("The Following Error occurred while trying to change the Start-Up Integration ..." & vbCr & vbCr & ex.Message, MsgBoxStyle.Critical, "Error !")
+        End Try
+    End Sub
+
+    Private Sub settingsbtn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles settingsbtn1.Click
         Dim menuposx As Integer = Me.Location.X + settingsbtn1.Location.X
         ' The menu opens 20 pixels below the button, in screen coordinates from the form's
         ' location.
@@ -692,7 +708,7 @@ Partial Public Class Form1
         settings1.Show(menuposx, menuposy)
     End Sub
 
-    Private Sub option1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub option1_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles option1.CheckedChanged
         If option1.Checked = True Then
             ToolTip2.Active = True
         Else
@@ -700,7 +716,7 @@ Partial Public Class Form1
         End If
     End Sub
 
-    Private Sub combooption8_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub combooption8_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles combooption8.TextChanged
         Try
             Dim thevalue As Double
             ' Non-numeric text throws and shows the message. Opacity runs from 0 to 1, so "0.8"

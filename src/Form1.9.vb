@@ -116,7 +116,7 @@ Partial Public Class Form1
         unlock1_Click(sender, e)
     End Sub
 
-    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         ' Settings are saved before End, because End stops the program without the normal form
         ' close.
         savesettings()

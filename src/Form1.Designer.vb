@@ -452,6 +452,7 @@ Partial Class Form1
         '
         'ToolTip2
         '
+        Me.ToolTip2.Active = False
         '
         'imglist1
         '
@@ -781,8 +782,6 @@ Partial Class Form1
         'option1
         '
         Me.option1.CheckOnClick = True
-        Me.option1.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.option1.Checked = True
         Me.option1.Name = "option1"
         Me.option1.Text = "Show Tooltips"
         '
@@ -840,7 +839,6 @@ Partial Class Form1
         Me.balloontimeout1.ComboBox.Text = "4000"
         Me.balloontimeout1.Name = "balloontimeout1"
         Me.balloontimeout1.Text = "4000"
-        AddHandler Me.balloontimeout1.ComboBox.TextChanged, AddressOf Me.balloontimeout1_TextChanged
         '
         'opacitysettings1
         '
@@ -868,7 +866,6 @@ Partial Class Form1
         Me.combooption8.ComboBox.Text = "1.0"
         Me.combooption8.Name = "combooption8"
         Me.combooption8.Text = "1.0"
-        AddHandler Me.combooption8.ComboBox.TextChanged, AddressOf Me.combooption8_TextChanged
         '
         'option10
         '

@@ -5,7 +5,6 @@ Imports System.Reflection
 ''' </summary>
 Module Helper
     Public Boxes As Integer
-    Public LastBox As String
     Private reply As MsgBoxResult
     Private WithEvents answerer As New System.Windows.Forms.Timer With {.Interval = 200}
 
@@ -38,7 +37,6 @@ Module Helper
         For Each f As Form In Application.OpenForms
             If f.GetType().Name.Contains("MessageBox") Then
                 Boxes += 1
-                LastBox = f.Controls.Cast(Of Control).Aggregate("", Function(s, c) s & c.Text & " ")
                 f.DialogResult = reply
                 Exit For
             End If
