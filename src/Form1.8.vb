@@ -158,10 +158,10 @@ Partial Public Class Form1
                     Exit Sub
                 End If
             Next
-            MsgBox("There was an error while trying to modify the selected thread", MsgBoxStyle.Critical, "Error !")
         Catch ex As Exception
-            MsgBox("There was an error while trying to modify the selected thread", MsgBoxStyle.Critical, "Error !")
         End Try
+        ' Reached when no thread has the selected Id or the change failed.
+        MsgBox("There was an error while trying to modify the selected thread", MsgBoxStyle.Critical, "Error !")
     End Sub
 
     Private Sub List1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles List1.SelectedIndexChanged
