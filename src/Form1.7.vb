@@ -183,13 +183,14 @@ Partial Public Class Form1
             While True
                 ' Column 1 holds the process ID as text, written by refreshprocesses.
                 taska1 = prcs1.Items(taska).SubItems(1).Text
-                taska2 = Process.GetProcessById(taska1)
+                ' The row and PID are noted before the lookup, so the handler drops the ended one.
+                index1.Text = taska
                 app1.Tag = taska1
+                taska2 = Process.GetProcessById(taska1)
                 If taska = prcs1.Items.Count - 1 Then
                     Exit While
                 End If
                 taska = taska + 1
-                index1.Text = taska
             End While
         Catch exx As Exception
             Try

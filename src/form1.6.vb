@@ -291,15 +291,13 @@ Partial Public Class Form1
         End Try
     End Sub
     Private Sub appremove()
-        Dim uname As Process
-        ' This lookup is also outside the Try. The caller's handler receives the exception when
-        ' the process is already gone.
-        uname = Process.GetProcessById(app1.Tag)
         Dim conter As Integer
         conter = 0
         Try
             Dim tcsid, tpr As Integer
-            tcsid = uname.Id
+            ' The PID is taken from the Tag itself, so the rows of a process that is already gone
+            ' are removed too.
+            tcsid = app1.Tag
             Do
                 If app1.Items.Count <> 0 Then
                     tpr = app1.Items(conter).SubItems(3).Text

@@ -106,4 +106,27 @@ Public Class ProcessesTests
         f.MenuItem2.PerformClick()
         Assert.IsTrue(p.WaitForExit(5000))
     End Sub
+
+    <Test>
+    Public Sub EndedApplicationsLeaveApplicationsPage()
+        Dim q = Child(), r = Child()
+        For i = 1 To 50
+            Tick(f.Timer4)
+            If Row(f.prcs1, q) IsNot Nothing And Row(f.prcs1, r) IsNot Nothing Then Exit For
+        Next
+        f.Tab1.SelectedIndex = 0
+        Tick(f.Timer2)
+        Assert.IsNotNull(Row(f.app1, q, 3))
+        Assert.IsNotNull(Row(f.app1, r, 3))
+        ' Timer4 on another page drops q; Timer2 on the Applications page drops r.
+        f.Tab1.SelectedIndex = 3
+        q.Kill() : q.WaitForExit()
+        For i = 1 To 5 : Tick(f.Timer4) : Next
+        Assert.IsNull(Row(f.app1, q, 3))
+        f.Tab1.SelectedIndex = 0
+        r.Kill() : r.WaitForExit()
+        For i = 1 To 5 : Tick(f.Timer2) : Next
+        Assert.IsNull(Row(f.app1, r, 3))
+        Assert.IsNotNull(Row(f.app1, p, 3), "a live application keeps its row")
+    End Sub
 End Class
