@@ -419,7 +419,7 @@ Partial Public Class Form1
                         Continue Do
                     End If
                 End If
-            Loop
+            Loop Until diff < 0
         Else
             'cannot open its location
             MsgBox("This option is not available for processes 'Idle' and 'System'", MsgBoxStyle.Information, "Error !")
@@ -485,7 +485,7 @@ Partial Public Class Form1
                 diff = diff - 1
                 Continue Do
             End If
-        Loop
+        Loop Until diff < 0
     End Sub
     Private Sub app1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles app1.DoubleClick
         On Error Resume Next
@@ -544,7 +544,7 @@ Partial Public Class Form1
                         Continue Do
                     End If
                 End If
-            Loop
+            Loop Until diff < 0
         Else
             'cannot open its location
             MsgBox("This option is not available for processes 'Idle' and 'System'", MsgBoxStyle.Information, "Error !")

@@ -62,6 +62,10 @@ Public Class ProcessesTests
     <Test>
     Public Sub OpenLocationReachesExplorer()
         Dim log = StubLog()
+        f.prcs1.SelectedItems.Clear()
+        f.MenuItem9.PerformClick()
+        Pump(1000)
+        Assert.AreEqual("", IO.File.ReadAllText(log), "no row, nothing opened")
         Choose(f.prcs1, Row(f.prcs1, p))
         f.MenuItem9.PerformClick()
         Pump(1000)
