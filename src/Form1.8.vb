@@ -783,15 +783,13 @@ Partial Public Class Form1
         ' inside the call; the flag ends that loop after one level.
         Static showing As Boolean
         If showing Then Exit Sub
+        ' Timer1_Tick shows the next entry itself; on Mono its hiding of the icon raises this
+        ' event, which would show a second entry at once.
+        If Timer1.Enabled Then Exit Sub
         showing = True
         Try
-            If logs1.Items.Count = 1 Then
+            If logs1.Items.Count > 0 Then
                 Dim itemsz As ListViewItem = logs1.Items(0)
-                Icon1.ShowBalloonTip(3000, itemsz.Text, itemsz.SubItems(1).Text, ToolTipIcon.Info)
-                Icon1.Tag = itemsz.SubItems(2).Text
-            End If
-            If logs1.Items.Count > 1 Then
-                Dim itemsz As ListViewItem = logs1.Items(1)
                 Icon1.ShowBalloonTip(3000, itemsz.Text, itemsz.SubItems(1).Text, ToolTipIcon.Info)
                 Icon1.Tag = itemsz.SubItems(2).Text
             Else

@@ -476,19 +476,13 @@ Partial Public Class Form1
         Icon1.Visible = False
         Icon1.Visible = True
         Try
-            If logs1.Items.Count = 1 Then
+            ' Icon1_BalloonTipShown dropped the entry on screen, so index 0 is the next one.
+            If logs1.Items.Count > 0 Then
                 Dim itm As ListViewItem = logs1.Items(0)
                 Icon1.ShowBalloonTip(3000, itm.Text, itm.SubItems(1).Text, ToolTipIcon.Info)
                 Icon1.Tag = itm.SubItems(2).Text
-            End If
-            ' Index 1 is the entry after the one Timer6 showed from the top of the list.
-            If logs1.Items.Count > 1 Then
-                Dim itm As ListViewItem = logs1.Items(1)
-                Icon1.ShowBalloonTip(3000, itm.Text, itm.SubItems(1).Text, ToolTipIcon.Info)
-                Icon1.Tag = itm.SubItems(2).Text
             Else
-                ' With exactly one entry, the tag is set above and then cleared here, so Timer6
-                ' may show that entry again.
+                ' With the queue empty, the tag is cleared so that Timer6 shows the next entry.
                 Icon1.Tag = ""
             End If
         Catch ex As Exception

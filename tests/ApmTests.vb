@@ -99,6 +99,21 @@ Public Class ApmTests
     End Sub
 
     <Test>
+    Public Sub QueuedNoticesShowOnceInOrder()
+        For Each n In {"A", "B", "C"}
+            f.logs1.Items.Add(n).SubItems.AddRange({"notice " & n, "tag" & n})
+        Next
+        Dim shown = 0, tags As New List(Of Object)
+        AddHandler f.Icon1.BalloonTipShown, Sub() shown += 1
+        Tick(f.Timer6) : tags.Add(f.Icon1.Tag)
+        Tick(f.Timer1) : tags.Add(f.Icon1.Tag)
+        Raise(f.Icon1, "BalloonTipClosed") : tags.Add(f.Icon1.Tag)
+        Tick(f.Timer1) : tags.Add(f.Icon1.Tag)
+        Assert.AreEqual({"tagA", "tagB", "tagC", ""}, tags.ToArray())
+        Assert.AreEqual(3, shown)
+    End Sub
+
+    <Test>
     Public Sub BalloonClickEndsTaggedProcess()
         f.apmlist1.Items.Add("pmchild")
         f.Icon1.Tag = "(%)" & p.Id
