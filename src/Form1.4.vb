@@ -7,6 +7,11 @@ Partial Public Class Form1
         savesettings()
     End Sub
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' On Mono, a change of ShowInTaskbar re-creates the window and raises Load again; the
+        ' flag keeps the saved lists and options from being loaded a second time.
+        Static loaded As Boolean
+        If loaded Then Exit Sub
+        loaded = True
         Try
             Dim allproc As Array
             Dim procresult As MsgBoxResult

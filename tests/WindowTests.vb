@@ -39,6 +39,20 @@ Public Class WindowTests
     End Sub
 
     <Test>
+    Public Sub WindowRecreationLoadsSettingsOnce()
+        f.Tab1.SelectedIndex = 5
+        f.addblack1.PerformClick()
+        f.addprcsname1.Text = "blackone"
+        f.adddone1.PerformClick()
+        f.Close()
+        f = Start(keep:=True)
+        f.option5.PerformClick()
+        f.minbtn1.PerformClick()
+        Assert.AreEqual(1, f.Blacklist1.Items.Count)
+        Assert.IsTrue(f.option5.Checked And f.ShowInTaskbar)
+    End Sub
+
+    <Test>
     Public Sub OpacityRefusesText()
         f.combooption8.Text = "dim"
         Pump(500)
