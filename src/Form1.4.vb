@@ -164,8 +164,8 @@ Partial Public Class Form1
             rk = rk.CreateSubKey("EX")
             ctr = rk.ValueCount
             count = 0
-            ' Values here are named by index, "0" to "n-1". Both the EX and IN keys feed apmlist1,
-            ' EX items first.
+            ' Values here are named by index, "0" to "n-1". The EX key feeds apmlist1 (exclusion)
+            ' and the IN key apmlist2 (inclusion).
             For count = 0 To ctr - 1
                 get_value = rk.GetValue(count, "")
                 apmlist1.Items.Add(get_value)
@@ -176,7 +176,7 @@ Partial Public Class Form1
             count = 0
             For count = 0 To ctr - 1
                 get_value = rk.GetValue(count, "")
-                apmlist1.Items.Add(get_value)
+                apmlist2.Items.Add(get_value)
             Next
             rk = Application.CommonAppDataRegistry
             rk = rk.CreateSubKey("DIS")

@@ -127,8 +127,8 @@ Partial Public Class Form1
 
     Private Sub option10_CheckChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles option10.CheckedChanged
         Try
-            ' Master switch: it enables or disables every APM menu item and the APM timer
-            ' together.
+            ' Master switch: it enables or disables every APM menu item together. The APM timer
+            ' stops with it, and runs again only while option100 is checked.
             If option10.Checked = False Then
                 option100.Enabled = False
                 option102.Enabled = False
@@ -150,7 +150,7 @@ Partial Public Class Form1
                 apmlistdropdown2.Enabled = True
                 option106.Enabled = True
                 option1060.Enabled = True
-                Timer10.Enabled = True
+                Timer10.Enabled = option100.Checked
                 apmindicator1.Show()
                 PerformAutomaticProcessManagementToolStripMenuItem.Enabled = True
             End If

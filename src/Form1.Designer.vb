@@ -2523,6 +2523,7 @@ Partial Class Form1
         Me.Controls.Add(Me.ListView1)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.None
         Me.Name = "Form1"
+        Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Process Manager"
         Me.ToolTip2.SetToolTip(Me.minbtn1, "Minimize")

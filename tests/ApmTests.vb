@@ -83,6 +83,7 @@ Public Class ApmTests
 
     <Test>
     Public Sub SwitchesStayOppositeAndExclusive()
+        f.option100.PerformClick()
         f.disableapm1.PerformClick()
         Assert.IsFalse(f.option10.Checked)
         Assert.IsFalse(f.option100.Enabled)
@@ -90,6 +91,7 @@ Public Class ApmTests
         f.option10.PerformClick()
         Assert.IsFalse(f.disableapm1.Checked)
         Assert.IsTrue(f.option100.Enabled)
+        Assert.IsFalse(f.Timer10.Enabled, "continuous APM stays off as option100 says")
         f.option105.PerformClick()
         Assert.IsTrue(f.option105.Checked And Not f.option104.Checked)
         f.option104.PerformClick()
