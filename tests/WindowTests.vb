@@ -37,16 +37,7 @@ Public Class WindowTests
         Assert.AreEqual("0.8", f.combooption8.Text)
         Assert.AreEqual(0.8, f.Opacity, 0.01)
         Assert.AreEqual(0, Boxes)
-    End Sub
-
-    <Test>
-    Public Sub WindowRecreationLoadsSettingsOnce()
-        f.Tab1.SelectedIndex = 5
-        f.addblack1.PerformClick()
-        f.addprcsname1.Text = "blackone"
-        f.adddone1.PerformClick()
-        f.Close()
-        f = Start(keep:=True)
+        ' Show In Taskbar and minimizing re-create the window; the lists are not loaded again.
         f.option5.PerformClick()
         f.minbtn1.PerformClick()
         Assert.AreEqual(1, f.Blacklist1.Items.Count)
