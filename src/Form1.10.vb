@@ -24,7 +24,8 @@ Partial Public Class Form1
                 PArray = Global.System.Diagnostics.Process.GetProcesses() '//  GET PROCESSES
                 ArraySize = PArray.LongLength '// GET ARRAY SIZE
                 ' The first tick after CParray is Nothing only stores the snapshot. Processes are
-                ' first checked on the following tick.
+                ' handed to checkprocess from the following tick, which keeps a first reading of
+                ' each and checks it from the tick after that.
                 If CParray Is Nothing Then
                     CParray = PArray
                 Else
@@ -58,10 +59,10 @@ Partial Public Class Form1
                 PTotalTime = CPtargetp.TotalProcessorTime.TotalMilliseconds
                 ' The extra CPU milliseconds since the pause began, divided by 100. For example,
                 ' 9,500 ms more gives 95, so the pause holds. 8,000 ms gives 80, which is under 90
-                ' and changes the Tag.
+                ' and clears the Tag, so full scanning resumes on the next tick.
                 TotalPercent = (PTotalTime - TpTime) / 100
                 If TotalPercent < 90 Then
-                    Timer10.Tag = "EN"
+                    Timer10.Tag = Nothing
                 End If
             End If
         End If
@@ -86,10 +87,17 @@ Partial Public Class Form1
             CpuUsage = 0
             CpPercent = 0
             Issue = Nothing
-            TimeT = CInt(p.TotalProcessorTime.TotalMilliseconds)
-            ' The difference in milliseconds is divided by 10. VB "/" gives a Double, and
-            ' assigning it to an Integer rounds half to even. For example, 955 ms gives 95.5,
-            ' which becomes 96.
+            ' TimeT is the reading of the previous tick. A process seen for the first time only
+            ' has its reading kept, and is checked from the next tick on.
+            If Not CPtimes.ContainsKey(p.Id) Then
+                CPtimes(p.Id) = TotalT
+                Exit Sub
+            End If
+            TimeT = CPtimes(p.Id)
+            CPtimes(p.Id) = TotalT
+            ' The difference in milliseconds over the one-second tick is divided by 10. VB "/"
+            ' gives a Double, and assigning it to an Integer rounds half to even. For example,
+            ' 955 ms gives 95.5, which becomes 96.
             CpuUsage = (TotalT - TimeT) / 10
             ' Names in the exclusion list are compared case-insensitively. Any match skips the
             ' process before its responsiveness is read.
@@ -230,8 +238,8 @@ Partial Public Class Form1
                 Else
                     If option105.Checked Then '//ask before terminating
                         Dim MB As MsgBoxResult
-                        MB = MsgBox(p.ProcessName & vbCr & vbCr & "This Process Has The Following Issues ..." & vbCr & vbCr & s & vbCr & vbCr & "Do You Want To Terminate This Process ?" & vbCr & vbCr & "[CANCEL] To Add This Process to Exclusion List Of APM", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Automatic Process Management")
-                        If MB = MsgBoxResult.Ok Then
+                        MB = MsgBox(p.ProcessName & vbCr & vbCr & "This Process Has The Following Issues ..." & vbCr & vbCr & s & vbCr & vbCr & "Do You Want To Terminate This Process ?" & vbCr & vbCr & "[CANCEL] To Add This Process to Exclusion List Of APM", MsgBoxStyle.YesNoCancel + MsgBoxStyle.Information, "Automatic Process Management")
+                        If MB = MsgBoxResult.Yes Then
                             p.Kill()
                         Else
                             If logs1.Items.Count = 0 Then

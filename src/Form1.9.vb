@@ -230,7 +230,6 @@ Partial Public Class Form1
                         ElseIf asn = MsgBoxResult.No Then
                             ' No skips the unrecognised-process stage, but the timer rule below
                             ' still applies.
-                            Exit Try
                         ElseIf asn = MsgBoxResult.Yes Then
                             cleanEX()
                         End If
@@ -274,36 +273,38 @@ Partial Public Class Form1
             Dim num As Long = sss.LongLength
             Dim fg As Integer
             For fg = 0 To num - 1
-                ' The Try wraps the whole loop. The first exception, for example from reading
-                ' MainModule of a process this one cannot open, ends the scan and shows the error
-                ' box.
-                Dim proces As Process = sss.GetValue(fg)
-                Dim pid As Integer = proces.Id
+                ' A process that cannot be read, for example one whose MainModule this one cannot
+                ' open, is skipped and the scan goes on with the next one.
+                Try
+                    Dim proces As Process = sss.GetValue(fg)
+                    Dim pid As Integer = proces.Id
 
-                ' PIDs 0 and 4 and the csrss and winlogon processes are always skipped, whatever
-                ' their version data.
-                If pid <> 4 And pid <> 0 And proces.ProcessName <> "csrss" And proces.ProcessName <> "winlogon" Then
-                    ' A process counts as unrecognised when its company name is empty. It also
-                    ' counts when the company is not "Microsoft Corporation" and any of Comments,
-                    ' FileDescription, LegalCopyright or LegalTrademarks is empty.
-                    If proces.MainModule.FileVersionInfo.CompanyName <> "Microsoft Corporation" Then
-                        If proces.MainModule.FileVersionInfo.CompanyName <> "" Then
-                            If proces.MainModule.FileVersionInfo.Comments <> "" And proces.MainModule.FileVersionInfo.FileDescription <> "" And proces.MainModule.FileVersionInfo.LegalCopyright <> "" And proces.MainModule.FileVersionInfo.LegalTrademarks <> "" Then
+                    ' PIDs 0 and 4 and the csrss and winlogon processes are always skipped, whatever
+                    ' their version data.
+                    If pid <> 4 And pid <> 0 And proces.ProcessName <> "csrss" And proces.ProcessName <> "winlogon" Then
+                        ' A process counts as unrecognised when its company name is empty. It also
+                        ' counts when the company is not "Microsoft Corporation" and any of Comments,
+                        ' FileDescription, LegalCopyright or LegalTrademarks is empty.
+                        If proces.MainModule.FileVersionInfo.CompanyName <> "Microsoft Corporation" Then
+                            If proces.MainModule.FileVersionInfo.CompanyName <> "" Then
+                                If proces.MainModule.FileVersionInfo.Comments <> "" And proces.MainModule.FileVersionInfo.FileDescription <> "" And proces.MainModule.FileVersionInfo.LegalCopyright <> "" And proces.MainModule.FileVersionInfo.LegalTrademarks <> "" Then
+                                Else
+                                    ' killEX reads its target from EXtargetp, so the field has to be
+                                    ' set before each call.
+                                    EXtargetp = proces
+                                    killEX()
+                                End If
                             Else
-                                ' killEX reads its target from EXtargetp, so the field has to be
-                                ' set before each call.
                                 EXtargetp = proces
                                 killEX()
                             End If
-                        Else
-                            EXtargetp = proces
-                            killEX()
+
+
                         End If
-
-
+                    Else
                     End If
-                Else
-                End If
+                Catch ex2 As Exception
+                End Try
             Next
 
             If option102.Checked = True Then

@@ -104,6 +104,11 @@ Partial Public Class Form1
     ''' time.
     ''' </summary>
     Dim CParray As Array
+    ''' <summary>
+    ''' Each process's CPU milliseconds at its last scan, by PID, so checkprocess measures the use
+    ''' between two ticks.
+    ''' </summary>
+    Dim CPtimes As New Hashtable
 #End Region
 
     'Required by the Windows Form Designer

@@ -50,7 +50,7 @@ Public Class ApmTests
             f.apmlist2.Items.Add("pmvictim")
             f.option100.PerformClick() : f.option100.PerformClick()
             Assert.IsTrue(f.Timer10.Enabled)
-            Tick(f.Timer10) : Tick(f.Timer10)
+            Tick(f.Timer10) : Tick(f.Timer10) : Tick(f.Timer10)
             Assert.IsTrue(q.WaitForExit(5000), "the inclusion list ends it at once")
             Assert.IsFalse(p.HasExited, "the exclusion list spares it")
             f.option100.PerformClick()
@@ -58,6 +58,42 @@ Public Class ApmTests
         Finally
             If Not q.HasExited Then q.Kill()
         End Try
+    End Sub
+
+    <Test>
+    Public Sub HighCpuPausesScanUntilTargetCalms()
+        If Not IO.File.Exists("/tmp/pmbusy") Then IO.File.Copy("/bin/sh", "/tmp/pmbusy")
+        ' Started through sh, since Mono reads no CPU time for a child of its own.
+        Process.Start("/bin/sh", "-c ""/tmp/pmbusy -c 'while :; do :; done' & sleep 0.5""").WaitForExit()
+        Dim q = Process.GetProcessesByName("pmbusy").Single()
+        Try
+            For Each name In Process.GetProcesses().Select(Function(x) x.ProcessName).Distinct()
+                If name <> "pmbusy" Then f.apmlist1.Items.Add(name)
+            Next
+            f.option102.PerformClick()
+            f.option107.Checked = True
+            Tick(f.Timer10) : Tick(f.Timer10)
+            Threading.Thread.Sleep(1500)
+            Tick(f.Timer10)
+            Assert.IsNotNull(f.Timer10.Tag, "a process using a whole core pauses the scan")
+            Tick(f.Timer10)
+            Assert.IsNull(f.Timer10.Tag, "a short burst ends the pause")
+            Tick(f.Timer10)
+            Assert.AreEqual("Continuous APM is Enabled", f.apmcondition1.Text)
+        Finally
+            q.Kill()
+        End Try
+    End Sub
+
+    <Test>
+    Public Sub ConfirmAnsweredNoKeepsContinuousApm()
+        f.option105.PerformClick()
+        Assert.IsTrue(f.option100.Checked And f.option102.Checked)
+        Answer(MsgBoxResult.No)
+        f.PerformAutomaticProcessManagementToolStripMenuItem.PerformClick()
+        Assert.AreEqual(2, Boxes)
+        Assert.IsTrue(f.Timer10.Enabled)
+        Assert.IsFalse(p.HasExited)
     End Sub
 
     <Test>
