@@ -32,7 +32,7 @@ Partial Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            MsgBox("There was a Problem While Detecting Other Instances of Process Manager", 16 & 0, "Error !")
+            MsgBox("There was a Problem While Detecting Other Instances of Process Manager", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error !")
         End Try
 
         mainicn1.Image = Me.Icon.ToBitmap

@@ -4,9 +4,10 @@ Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Loads the details of the last process named Label1.Tag into tree1, the priority and boost
-    ''' controls and both lists. tree1 must already have every node indexed below. Any exception
-    ''' jumps to the empty Catch, and the remaining nodes and lists keep their old contents.
+    ''' Loads the details of the process named Label1.Tag whose Id is in ComboBox1.Tag into tree1,
+    ''' the priority and boost controls and both lists. tree1 must already have every node indexed
+    ''' below. The tree is cleared first, so when an exception jumps to the empty Catch the
+    ''' remaining nodes stay empty instead of showing the previous process.
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
@@ -17,17 +18,19 @@ Partial Public Class Form1
             Dim thrd As Process
 
             If Label1.Tag <> "-" Then
-                myp = Process.GetProcessesByName(Label1.Tag)
+                ' Only the process with the Id in ComboBox1.Tag, the row the user chose, is kept.
+                myp = Array.FindAll(Process.GetProcessesByName(Label1.Tag), AddressOf shownprocess)
             Else
                 Exit Sub
             End If
 
             If myp.Length <> 0 Then
-                ' Rank is 1 here, so flen is the array length and thrd is the last matching
-                ' process. With two processes of the same name, index 1 is used.
+                ' Rank is 1 here, so flen is the array length and thrd is its last, here only,
+                ' process.
                 idx = myp.Rank
                 flen = myp.GetLongLength(idx - 1)
                 thrd = myp.GetValue(flen - 1)
+                cleartree()
 
                 ' Holds the process Id that the priority handler reads, so priority changes target
                 ' this exact process rather than a name lookup.
@@ -142,8 +145,9 @@ Partial Public Class Form1
         End If
     End Sub
     ''' <summary>
-    ''' Fills List1 with one row per loaded module and list2 with one row per thread of the last
-    ''' process named Label1.Tag. Rows are only appended, so callers clear both lists first.
+    ''' Fills List1 with one row per loaded module and list2 with one row per thread of the
+    ''' process whose Id is in ComboBox1.Tag. Rows are only appended, so callers clear both lists
+    ''' first.
     ''' </summary>
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         On Error Resume Next
@@ -155,11 +159,10 @@ Partial Public Class Form1
         Dim s As String
         Dim bmp As System.Drawing.Bitmap
 
-        myp = Process.GetProcessesByName(Label1.Tag)
+        myp = Array.FindAll(Process.GetProcessesByName(Label1.Tag), AddressOf shownprocess)
         If myp.Length <> 0 Then
             ' For a one-dimensional array Rank is 1, so this reads the length of dimension 0, and
-            ' the last process with the name is used. With three matches, flen is 3 and element 2
-            ' is taken.
+            ' the last process is used; only the one with the shown Id is left in the array.
             idx = myp.Rank
             flen = myp.GetLongLength(idx - 1)
             prcs = myp.GetValue(flen - 1)
@@ -239,6 +242,12 @@ Partial Public Class Form1
             Loop
         End If
     End Sub
+    ''' <summary>
+    ''' True for the process whose Id is in ComboBox1.Tag, the one the details show.
+    ''' </summary>
+    Private Function shownprocess(ByVal p As Process) As Boolean
+        Return p.Id = ComboBox1.Tag
+    End Function
     Private Sub LinkLabel2_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
         On Error Resume Next
         List1.Items.Clear()
@@ -331,13 +340,14 @@ Partial Public Class Form1
 
     End Sub
     ''' <summary>
-    ''' The process is chosen by name, not Id, so Label1.Tag must be set before Button1_Click reads
-    ''' it.
+    ''' The row's name and Id are put in Label1.Tag and ComboBox1.Tag before Button1_Click reads
+    ''' them.
     ''' </summary>
     Private Sub prcs1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prcs1.DoubleClick
         Try
             Label1.Text = "For [ " & prcs1.SelectedItems.Item(0).Text & " ]"
             Label1.Tag = prcs1.SelectedItems.Item(0).Text
+            ComboBox1.Tag = prcs1.SelectedItems.Item(0).SubItems(1).Text
 
             Button1_Click(sender, e)
             hider1.Hide()

@@ -15,15 +15,16 @@ Partial Public Class Form1
             Dim allprcs As Array
             Dim prcsnum As Integer = 0
             If Label1.Tag <> "-" Then
-                allprcs = Process.GetProcessesByName(Label1.Tag)
+                ' Only the process with the Id in ComboBox1.Tag, the one shown, is kept.
+                allprcs = Array.FindAll(Process.GetProcessesByName(Label1.Tag), AddressOf shownprocess)
             Else
                 Exit Sub
             End If
-            ' Nothing compares as 0 for an Integer, so an empty result (no process by that name)
+            ' Nothing compares as 0 for an Integer, so an empty result (the process has gone)
             ' leaves every node with its previous text.
             If allprcs.Length <> Nothing Then
-                ' Rank is 1 here, so this is the array length; the last process returned with that
-                ' name is shown. With three instances, index 2 is used.
+                ' Rank is 1 here, so this is the array length; the last, here only, process is
+                ' shown.
                 Dim rankallprcs As Integer = allprcs.Rank
                 Dim lenallprcs As Integer = allprcs.GetLongLength(rankallprcs - 1)
                 Dim knprcs As Process = allprcs.GetValue(lenallprcs - 1)

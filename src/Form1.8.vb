@@ -21,25 +21,24 @@ Partial Public Class Form1
             Dim mainfr As Integer
             While True
                 subfr = list2.Items(maincouner).Text
+                ' Each row is compared with the threads from the first one on.
+                subcouner = 0
                 While True
                     mainfr = selthejvhf.Threads(subcouner).Id
                     If (subfr = mainfr) = False Then
                         If subcouner <> selthejvhf.Threads.Count - 1 Then
                             subcouner += 1
-                            Exit While
                         Else
                             list2.Items.RemoveAt(maincouner)
                             ' Label23 shows the row count and has to be updated after every
-                            ' removal.
+                            ' removal. The next row has moved into this position.
                             Label23.Text = list2.Items.Count
+                            maincouner -= 1
                             Exit While
                         End If
                     Else
-                        If subcouner <> selthejvhf.Threads.Count - 1 Then
-                            subcouner += 1
-                        Else
-                            Exit Sub
-                        End If
+                        ' The thread still runs, so its row is kept.
+                        Exit While
                     End If
                 End While
                 If maincouner <> list2.Items.Count - 1 Then
@@ -220,13 +219,14 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MenuItem18_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuItem18.Click, List1.DoubleClick
+        ' Declared outside the Try, so the error box can show it even when no row is selected.
+        Dim path As String = ""
         Try
-            Dim path As String = List1.SelectedItems(0).SubItems(1).Text
+            path = List1.SelectedItems(0).SubItems(1).Text
             ' The path is wrapped in quotes so that folders with spaces reach explorer as a single
             ' argument. Style 1 opens a normal window with focus.
             Shell("explorer """ & path & """", 1)
         Catch ex As Exception
-            Dim path As String = List1.SelectedItems(0).SubItems(1).Text
             MsgBox(ex.Message + " (" + path + ")", MsgBoxStyle.Critical, "Error !")
         End Try
     End Sub

@@ -21,7 +21,8 @@ Partial Public Class Form1
                     ' 450 ms gives 45, which reads as a percentage when the tick interval is one
                     ' second.
                     Dim difference As Decimal = (final - Timer11.Tag) / 10
-                    Me.cpubar1.Value = Convert.ToInt32(difference)
+                    ' More than one core can give over 100; the bar then stays full.
+                    Me.cpubar1.Value = Math.Min(Convert.ToInt32(difference), cpubar1.Maximum)
                     Me.cpuusage1.Text = Decimal.Truncate(difference) & "%"
                     ' A value of exactly 33 or 66 matches none of these tests, so the bar keeps
                     ' its previous colour.

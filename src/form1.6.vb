@@ -393,7 +393,7 @@ Partial Public Class Form1
             diff = iprfn.Length - 1
             Dim tprics As String
             Do
-                If Not ipr.ProcessName = "crcss" And Not ipr.ProcessName = "winlogon" Then
+                If Not ipr.ProcessName = "csrss" And Not ipr.ProcessName = "winlogon" Then
                     tprics = iprfn(diff)
                     If tprics = IO.Path.DirectorySeparatorChar Then
                         ' Everything after the separator is cut and the separator itself is kept,
@@ -409,7 +409,7 @@ Partial Public Class Form1
                     tprics = iprfn(diff)
                     If tprics = IO.Path.DirectorySeparatorChar Then
                         iprfn = iprfn.Remove(diff + 1, iprfn.Length - 1 - diff)
-                        ' For crcss and winlogon the first four characters of the path are also
+                        ' For csrss and winlogon the first four characters of the path are also
                         ' dropped before Explorer is opened.
                         iprfn = iprfn.Remove(0, 4)
                         Shell("explorer " & iprfn, AppWinStyle.NormalFocus)
@@ -428,8 +428,8 @@ Partial Public Class Form1
 
     Private Sub kill1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kill1.Click
         Dim trrrr As Diagnostics.Process
-        trrrr = Process.GetProcessById(ComboBox1.Tag)
         Try
+            trrrr = Process.GetProcessById(ComboBox1.Tag)
             ' Idle and System are refused by name before Kill is tried.
             If Not trrrr.ProcessName = "Idle" And Not trrrr.ProcessName = "System" Then
                 trrrr.Kill()
@@ -439,7 +439,7 @@ Partial Public Class Form1
             End If
         Catch ex As Exception
             Beep()
-            MsgBox("There was an error while trying to terminate [" & trrrr.ProcessName & "]", MsgBoxStyle.Critical)
+            MsgBox("There was an error while trying to terminate [" & Label1.Tag & "]", MsgBoxStyle.Critical)
         End Try
     End Sub
 #End Region
@@ -522,7 +522,7 @@ Partial Public Class Form1
             diff = iprfn.Length - 1
             Dim tprics As String
             Do
-                If Not ipr.ProcessName = "crcss" And Not ipr.ProcessName = "winlogon" Then
+                If Not ipr.ProcessName = "csrss" And Not ipr.ProcessName = "winlogon" Then
                     tprics = iprfn(diff)
                     If tprics = IO.Path.DirectorySeparatorChar Then
                         iprfn = iprfn.Remove(diff + 1, iprfn.Length - 1 - diff)

@@ -87,12 +87,39 @@ Public Class ProcessesTests
         f.exe1.PerformClick()
         Pump(1000)
         StringAssert.Contains("explorer " & IO.Path.GetDirectoryName(p.MainModule.FileName) & "/", IO.File.ReadAllText(log))
+        f.List1.SelectedItems.Clear()
+        Answer(MsgBoxResult.Ok)
+        f.MenuItem18.PerformClick()
         f.kill1.PerformClick()
         Assert.IsTrue(p.WaitForExit(5000))
+        f.kill1.PerformClick()
+        Pump(500)
+        Assert.AreEqual(2, Boxes, "no module chosen, and the process already gone: one box each")
         Tick(f.Timer3)
         Assert.IsFalse(f.kill1.Enabled, "the exited mark disables the actions")
         f.cpuhisclose1.PerformClick()
         Assert.IsFalse(f.tree1.Enabled)
+    End Sub
+
+    <Test>
+    Public Sub DetailsShowTheChosenOfTwoSameNamedProcesses()
+        Dim q = Child()
+        Try
+            f.Button5.PerformClick()
+            Dim chosen = If(Process.GetProcessesByName("pmchild").Last().Id = p.Id, q, p)
+            Choose(f.prcs1, Row(f.prcs1, chosen))
+            f.MenuItem11.PerformClick()
+            Assert.AreEqual("Process ID : " & chosen.Id, f.tree1.Nodes(0).Nodes(1).Text)
+            Tick(f.Timer3)
+            Assert.AreEqual("Process ID : " & chosen.Id, f.tree1.Nodes(0).Nodes(1).Text)
+            Dim self = Process.GetCurrentProcess()
+            f.ComboBox1.Tag = self.Id
+            f.Timer11.Tag = CLng(self.TotalProcessorTime.TotalMilliseconds) - 2000
+            Tick(f.Timer11)
+            Assert.AreEqual(1, f.cpuhis1.Items.Count, "over one core the history still grows")
+        Finally
+            q.Kill()
+        End Try
     End Sub
 
     <Test>
