@@ -25,8 +25,8 @@ Partial Public Class Form1
             End If
 
             If myp.Length <> 0 Then
-                ' Rank is 1 here, so flen is the array length and thrd is its last, here only,
-                ' process.
+                ' Rank is 1 here, so flen is the array length; after the filter above the array
+                ' holds only the chosen process, which thrd takes.
                 idx = myp.Rank
                 flen = myp.GetLongLength(idx - 1)
                 thrd = myp.GetValue(flen - 1)
@@ -161,8 +161,8 @@ Partial Public Class Form1
 
         myp = Array.FindAll(Process.GetProcessesByName(Label1.Tag), AddressOf shownprocess)
         If myp.Length <> 0 Then
-            ' For a one-dimensional array Rank is 1, so this reads the length of dimension 0, and
-            ' the last process is used; only the one with the shown Id is left in the array.
+            ' For a one-dimensional array Rank is 1, so this reads the length of dimension 0; the
+            ' array holds only the process with the shown Id.
             idx = myp.Rank
             flen = myp.GetLongLength(idx - 1)
             prcs = myp.GetValue(flen - 1)

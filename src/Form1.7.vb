@@ -23,7 +23,7 @@ Partial Public Class Form1
             ' Nothing compares as 0 for an Integer, so an empty result (the process has gone)
             ' leaves every node with its previous text.
             If allprcs.Length <> Nothing Then
-                ' Rank is 1 here, so this is the array length; the last, here only, process is
+                ' Rank is 1 here, so this is the array length; the array holds only the process
                 ' shown.
                 Dim rankallprcs As Integer = allprcs.Rank
                 Dim lenallprcs As Integer = allprcs.GetLongLength(rankallprcs - 1)
