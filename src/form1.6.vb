@@ -59,23 +59,23 @@ Partial Public Class Form1
 
 #Region "Double Click Events and Popup Menus in the Process Manager !"
     Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem1.Click
-        Dim thpr, prhere, thpf As Integer
+        Dim pid, row, rowpid As Integer
         Try
             ' Column 3 of the application list holds the PID, and assigning it to an Integer
             ' converts the text. A missing selection or unreadable text falls into the Catch.
-            thpr = app1.SelectedItems(0).SubItems(3).Text
-            If thpr.ToString <> "|1" Then
-                'indicates that there is an active process on the machine and its id shall be found in thpr
-                AppActivate(thpr)
+            pid = app1.SelectedItems(0).SubItems(3).Text
+            If pid.ToString <> "|1" Then
+                'indicates that there is an active process on the machine and its id shall be found in pid
+                AppActivate(pid)
             Else
-                prhere = 0
+                row = 0
                 Do
-                    thpf = prcs1.Items(prhere).SubItems(1).Text
-                    If thpf = thpr Then
-                        System.Diagnostics.Process.Start(prcs1.Items(prhere).SubItems(3).Text)
+                    rowpid = prcs1.Items(row).SubItems(1).Text
+                    If rowpid = pid Then
+                        System.Diagnostics.Process.Start(prcs1.Items(row).SubItems(3).Text)
                         Exit Do
                     End If
-                    prhere = prhere + 1
+                    row = row + 1
                 Loop
             End If
         Catch ex As Exception
@@ -87,12 +87,12 @@ Partial Public Class Form1
 
     Private Sub MenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem2.Click
         Try
-            Dim umpfu As Integer
+            Dim processid As Integer
             ' A failure to read the selection is ignored silently. Only a failure of Kill itself
             ' shows a message.
-            umpfu = app1.SelectedItems(0).SubItems(3).Text
+            processid = app1.SelectedItems(0).SubItems(3).Text
             Try
-                Process.GetProcessById(umpfu).Kill()
+                Process.GetProcessById(processid).Kill()
             Catch ex2 As Exception
                 MsgBox("There was an error while trying to terminate a process", MsgBoxStyle.Critical, "Error !")
             End Try
@@ -101,90 +101,90 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Timer2_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer2.Tick
-        Dim thatid, umpi, prvtu As Integer
-        Dim umuntxx As Process
+        Dim row, pid, memorykb As Integer
+        Dim proc As Process
         Try
             ' Rows are refreshed only while tab 0 or 1 is showing, so the list goes stale on any
             ' other tab. Any error not handled below lands in the empty Catch and ends this tick
             ' silently, and an empty list ends it at the first row read.
             If Tab1.SelectedIndex = 1 Or Tab1.SelectedIndex = 0 Then
-                thatid = 0
+                row = 0
                 Do
-                    umpi = prcs1.Items(thatid).SubItems(1).Text
+                    pid = prcs1.Items(row).SubItems(1).Text
                     ' PIDs 0 and 4 are the Idle and System entries, which the other handlers also
                     ' refuse; their rows go to the Else branch, which updates only the memory
                     ' column.
-                    If umpi <> 0 And umpi <> 4 Then
+                    If pid <> 0 And pid <> 4 Then
                         Try
-                            umuntxx = Process.GetProcessById(umpi)
+                            proc = Process.GetProcessById(pid)
                         Catch ex3 As Exception
                             ' A PID that can no longer be opened has its row dropped and the tick
                             ' ends there. Rows after it wait for the next tick.
-                            app1.Tag = prcs1.Items(thatid).SubItems(1).Text
-                            prcs1.Items(thatid).Remove()
+                            app1.Tag = prcs1.Items(row).SubItems(1).Text
+                            prcs1.Items(row).Remove()
                             appremove()
                             Exit Sub
                         End Try
-                        If umuntxx.HasExited = False Then
+                        If proc.HasExited = False Then
                             ' The working set is turned into whole KB with integer division, so
                             ' 52,428,800 bytes gives 51200 KB.
-                            prvtu = umuntxx.WorkingSet64 \ 1024
+                            memorykb = proc.WorkingSet64 \ 1024
                             ' Rows of 50000 KB or more are tinted MistyRose and rows from 10000 to
                             ' 49999 KB are tinted Ivory. Rows under 10000 KB keep whatever colour
                             ' they already had.
-                            If prvtu > 49999 Then
-                                prcs1.Items(thatid).BackColor = Color.MistyRose
+                            If memorykb > 49999 Then
+                                prcs1.Items(row).BackColor = Color.MistyRose
                             End If
-                            If prvtu < 50000 And prvtu > 9999 Then
-                                prcs1.Items(thatid).BackColor = Color.Ivory
+                            If memorykb < 50000 And memorykb > 9999 Then
+                                prcs1.Items(row).BackColor = Color.Ivory
                             End If
                             ' A process counts as an application only while it has a main window
                             ' title. app1.Tag carries the PID into apprefresh and appremove, so it
                             ' must be set before each call.
-                            If umuntxx.MainWindowTitle <> "" Then
-                                app1.Tag = umuntxx.Id
+                            If proc.MainWindowTitle <> "" Then
+                                app1.Tag = proc.Id
                                 apprefresh()
                             Else
-                                app1.Tag = umuntxx.Id
+                                app1.Tag = proc.Id
                                 appremove()
                             End If
                             Dim totaltime As TimeSpan
-                            totaltime = umuntxx.TotalProcessorTime
-                            Dim totaltimesecss As Integer
+                            totaltime = proc.TotalProcessorTime
+                            Dim totaltimems As Integer
                             ' CPU time is held in whole milliseconds in an Integer. Past about 2.1
                             ' billion ms the conversion overflows and the tick ends in the outer
                             ' Catch.
-                            totaltimesecss = Math.Round(totaltime.TotalMilliseconds)
-                            Dim cpuudupu As Integer
-                            cpuudupu = 0
+                            totaltimems = Math.Round(totaltime.TotalMilliseconds)
+                            Dim cpuchange As Integer
+                            cpuchange = 0
                             ' Column 4 holds the CPU milliseconds from the previous tick, and
                             ' column 6 shows the change since then.
-                            If Not prcs1.Items(thatid).SubItems(4).Text = totaltimesecss Then
+                            If Not prcs1.Items(row).SubItems(4).Text = totaltimems Then
                                 ' The difference is divided by 10. For example, going from 12000
                                 ' ms to 12500 ms gives 50.
-                                cpuudupu = Math.Round((totaltimesecss - prcs1.Items(thatid).SubItems(4).Text) / 10)
-                                prcs1.Items(thatid).SubItems(6).Text = cpuudupu
-                                prcs1.Items(thatid).SubItems(4).Text = totaltimesecss
+                                cpuchange = Math.Round((totaltimems - prcs1.Items(row).SubItems(4).Text) / 10)
+                                prcs1.Items(row).SubItems(6).Text = cpuchange
+                                prcs1.Items(row).SubItems(4).Text = totaltimems
                             Else
-                                prcs1.Items(thatid).SubItems(6).Text = "--"
+                                prcs1.Items(row).SubItems(6).Text = "--"
                             End If
-                            If prcs1.Items(thatid).SubItems(5).Text <> prvtu & " KB" Then
-                                prcs1.Items(thatid).SubItems(5).Text = prvtu & " KB"
+                            If prcs1.Items(row).SubItems(5).Text <> memorykb & " KB" Then
+                                prcs1.Items(row).SubItems(5).Text = memorykb & " KB"
                             End If
 
-                            If umuntxx.Responding = True Then
-                                If prcs1.Items(thatid).SubItems(2).Text <> "Responding" Then
-                                    prcs1.Items(thatid).SubItems(2).Text = "Responding"
+                            If proc.Responding = True Then
+                                If prcs1.Items(row).SubItems(2).Text <> "Responding" Then
+                                    prcs1.Items(row).SubItems(2).Text = "Responding"
                                 End If
                             Else
-                                If prcs1.Items(thatid).SubItems(2).Text <> "Busy" Then
-                                    prcs1.Items(thatid).SubItems(2).Text = "Busy"
+                                If prcs1.Items(row).SubItems(2).Text <> "Busy" Then
+                                    prcs1.Items(row).SubItems(2).Text = "Busy"
                                 End If
                             End If
 
                             ' Totals are recomputed only once the pass reaches the last row
                             ' without leaving early.
-                            If thatid = prcs1.Items.Count - 1 Then
+                            If row = prcs1.Items.Count - 1 Then
                                 prcscount1.Text = prcs1.Items.Count
                                 Dim ppo As Integer
                                 Dim toram, vars As Long
@@ -208,23 +208,23 @@ Partial Public Class Form1
                                 Loop
                                 Exit Do
                             Else
-                                thatid = thatid + 1
+                                row = row + 1
                             End If
                         End If
                     Else
                         ' Idle and System rows get "-" for CPU and status, and only their memory
                         ' figure is refreshed.
-                        umuntxx = Process.GetProcessById(umpi)
-                        prvtu = umuntxx.WorkingSet64 \ 1024
-                        prcs1.Items(thatid).SubItems(4).Text = "-"
-                        If prcs1.Items(thatid).SubItems(5).Text <> prvtu & " KB" Then
-                            prcs1.Items(thatid).SubItems(5).Text = prvtu & " KB"
+                        proc = Process.GetProcessById(pid)
+                        memorykb = proc.WorkingSet64 \ 1024
+                        prcs1.Items(row).SubItems(4).Text = "-"
+                        If prcs1.Items(row).SubItems(5).Text <> memorykb & " KB" Then
+                            prcs1.Items(row).SubItems(5).Text = memorykb & " KB"
                         End If
-                        prcs1.Items(thatid).SubItems(2).Text = "-"
-                        If thatid = prcs1.Items.Count - 1 Then
+                        prcs1.Items(row).SubItems(2).Text = "-"
+                        If row = prcs1.Items.Count - 1 Then
                             Exit Do
                         End If
-                        thatid = thatid + 1
+                        row = row + 1
                     End If
                 Loop
             End If
@@ -352,25 +352,25 @@ Partial Public Class Form1
 
     Private Sub MenuItem4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem4.Click
         On Error Resume Next
-        Dim idy As String
-        Dim uifaur As Integer
-        idy = app1.SelectedItems(0).SubItems(2).Text
-        uifaur = 0
+        Dim name As String
+        Dim index As Integer
+        name = app1.SelectedItems(0).SubItems(2).Text
+        index = 0
         Do
             ' The match is on process name, so when several instances share a name the first row
             ' wins.
-            If prcs1.Items(uifaur).Text = idy Then
+            If prcs1.Items(index).Text = name Then
                 Tab1.SelectedIndex = 1
-                prcs1.Items(uifaur).Selected = True
-                prcs1.TopItem = prcs1.Items(uifaur)
+                prcs1.Items(index).Selected = True
+                prcs1.TopItem = prcs1.Items(index)
                 Exit Sub
             Else
                 'extra error check
-                If uifaur = prcs1.Items.Count - 1 Then
+                If index = prcs1.Items.Count - 1 Then
                     MsgBox("Could Not Find the Process associated with this application", MsgBoxStyle.Critical)
                     Exit Sub
                 Else
-                    uifaur = uifaur + 1
+                    index = index + 1
                     Continue Do
                 End If
             End If
@@ -427,12 +427,12 @@ Partial Public Class Form1
     End Sub
 
     Private Sub kill1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles kill1.Click
-        Dim trrrr As Diagnostics.Process
+        Dim proc As Diagnostics.Process
         Try
-            trrrr = Process.GetProcessById(ComboBox1.Tag)
+            proc = Process.GetProcessById(ComboBox1.Tag)
             ' Idle and System are refused by name before Kill is tried.
-            If Not trrrr.ProcessName = "Idle" And Not trrrr.ProcessName = "System" Then
-                trrrr.Kill()
+            If Not proc.ProcessName = "Idle" And Not proc.ProcessName = "System" Then
+                proc.Kill()
             Else
                 Beep()
                 MsgBox("Telvebex Process Manager cannot terminate this process", MsgBoxStyle.Critical)
@@ -451,11 +451,11 @@ Partial Public Class Form1
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
-        Dim trrrr As Diagnostics.Process
+        Dim proc As Diagnostics.Process
         Try
-            trrrr = Process.GetProcessById(prcs1.SelectedItems(0).SubItems(1).Text)
-            If Not trrrr.ProcessName = "Idle" And Not trrrr.ProcessName = "System" Then
-                trrrr.Kill()
+            proc = Process.GetProcessById(prcs1.SelectedItems(0).SubItems(1).Text)
+            If Not proc.ProcessName = "Idle" And Not proc.ProcessName = "System" Then
+                proc.Kill()
             Else
                 Beep()
                 MsgBox("Telvebex Process Manager cannot terminate this process", MsgBoxStyle.Critical)
