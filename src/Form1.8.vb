@@ -13,27 +13,27 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub removethreads()
         Try
-            Dim selthejvhf As Process = Process.GetProcessById(ComboBox1.Tag)
-            Dim totalthrd As Long = selthejvhf.Threads.Count
-            Dim subcouner As Integer = 0
-            Dim maincouner As Integer = 0
-            Dim subfr As Integer
-            Dim mainfr As Integer
+            Dim proc As Process = Process.GetProcessById(ComboBox1.Tag)
+            Dim totalthrd As Long = proc.Threads.Count
+            Dim threadindex As Integer = 0
+            Dim rowindex As Integer = 0
+            Dim rowid As Integer
+            Dim threadid As Integer
             While True
-                subfr = list2.Items(maincouner).Text
+                rowid = list2.Items(rowindex).Text
                 ' Each row is compared with the threads from the first one on.
-                subcouner = 0
+                threadindex = 0
                 While True
-                    mainfr = selthejvhf.Threads(subcouner).Id
-                    If (subfr = mainfr) = False Then
-                        If subcouner <> selthejvhf.Threads.Count - 1 Then
-                            subcouner += 1
+                    threadid = proc.Threads(threadindex).Id
+                    If (rowid = threadid) = False Then
+                        If threadindex <> proc.Threads.Count - 1 Then
+                            threadindex += 1
                         Else
-                            list2.Items.RemoveAt(maincouner)
+                            list2.Items.RemoveAt(rowindex)
                             ' Label23 shows the row count and has to be updated after every
                             ' removal. The next row has moved into this position.
                             Label23.Text = list2.Items.Count
-                            maincouner -= 1
+                            rowindex -= 1
                             Exit While
                         End If
                     Else
@@ -41,8 +41,8 @@ Partial Public Class Form1
                         Exit While
                     End If
                 End While
-                If maincouner <> list2.Items.Count - 1 Then
-                    maincouner += 1
+                If rowindex <> list2.Items.Count - 1 Then
+                    rowindex += 1
                 Else
                     Exit Sub
                 End If
@@ -59,24 +59,24 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub ComboBox2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
         Try
-            Dim thejob As Process = Process.GetProcessById(ComboBox1.Tag)
+            Dim proc As Process = Process.GetProcessById(ComboBox1.Tag)
             If ComboBox2.SelectedIndex = 0 Then
-                thejob.PriorityClass = ProcessPriorityClass.Idle
+                proc.PriorityClass = ProcessPriorityClass.Idle
             End If
             If ComboBox2.SelectedIndex = 1 Then
-                thejob.PriorityClass = ProcessPriorityClass.BelowNormal
+                proc.PriorityClass = ProcessPriorityClass.BelowNormal
             End If
             If ComboBox2.SelectedIndex = 2 Then
-                thejob.PriorityClass = ProcessPriorityClass.Normal
+                proc.PriorityClass = ProcessPriorityClass.Normal
             End If
             If ComboBox2.SelectedIndex = 3 Then
-                thejob.PriorityClass = ProcessPriorityClass.AboveNormal
+                proc.PriorityClass = ProcessPriorityClass.AboveNormal
             End If
             If ComboBox2.SelectedIndex = 4 Then
-                thejob.PriorityClass = ProcessPriorityClass.High
+                proc.PriorityClass = ProcessPriorityClass.High
             End If
             If ComboBox2.SelectedIndex = 5 Then
-                thejob.PriorityClass = ProcessPriorityClass.RealTime
+                proc.PriorityClass = ProcessPriorityClass.RealTime
             End If
         Catch ex As Exception
 
@@ -89,12 +89,12 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub boost1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boost1.CheckedChanged
         Try
-            Dim thejoba As Process = Process.GetProcessById(ComboBox1.Tag)
+            Dim proc As Process = Process.GetProcessById(ComboBox1.Tag)
             If boost1.Checked = True Then
-                thejoba.PriorityBoostEnabled = True
+                proc.PriorityBoostEnabled = True
                 boost1.BackColor = Color.White
             Else
-                thejoba.PriorityBoostEnabled = False
+                proc.PriorityBoostEnabled = False
                 boost1.BackColor = Color.LightSteelBlue
             End If
         Catch ex As Exception
@@ -110,25 +110,25 @@ Partial Public Class Form1
     Private Sub boost2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles boost2.CheckedChanged
         Try
             If boost2.Tag <> 0 Then
-                Dim thejobs As Process = Process.GetProcessById(ComboBox1.Tag)
-                Dim filterzz As Integer = list2.SelectedItems(0).Text
-                Dim subcouner As Integer = 0
-                Dim selected As Integer
+                Dim proc As Process = Process.GetProcessById(ComboBox1.Tag)
+                Dim selectedid As Integer = list2.SelectedItems(0).Text
+                Dim threadindex As Integer = 0
+                Dim threadid As Integer
                 While True
-                    selected = thejobs.Threads(subcouner).Id
-                    If filterzz = selected Then
-                        Dim thethjob As ProcessThread = thejobs.Threads(subcouner)
+                    threadid = proc.Threads(threadindex).Id
+                    If selectedid = threadid Then
+                        Dim thread As ProcessThread = proc.Threads(threadindex)
                         If boost2.Checked = True Then
-                            thethjob.PriorityBoostEnabled = True
+                            thread.PriorityBoostEnabled = True
                             boost2.BackColor = Color.White
                         Else
-                            thethjob.PriorityBoostEnabled = False
+                            thread.PriorityBoostEnabled = False
                             boost2.BackColor = Color.LightSteelBlue
                         End If
                         Exit While
                     Else
-                        If Not subcouner = thejobs.Threads.Count - 1 Then
-                            subcouner += 1
+                        If Not threadindex = proc.Threads.Count - 1 Then
+                            threadindex += 1
                         Else
                             ' Reached when no thread of the process has the selected Id, for
                             ' example when the thread ended after the list was filled.
@@ -148,12 +148,12 @@ Partial Public Class Form1
     Private Sub prioritylist2_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles prioritylist2.SelectedIndexChanged
         Try
             ' The thread is found by the Id in the selected list2 row, as boost2_CheckedChanged finds it.
-            Dim thejobs As Process = Process.GetProcessById(ComboBox1.Tag)
-            Dim filterzz As Integer = list2.SelectedItems(0).Text
-            For Each thethjob As ProcessThread In thejobs.Threads
-                If thethjob.Id = filterzz Then
-                    thethjob.PriorityLevel = [Enum].Parse(GetType(ThreadPriorityLevel), prioritylist2.Text)
-                    list2.SelectedItems(0).SubItems(3).Text = thethjob.PriorityLevel.ToString
+            Dim proc As Process = Process.GetProcessById(ComboBox1.Tag)
+            Dim selectedid As Integer = list2.SelectedItems(0).Text
+            For Each thread As ProcessThread In proc.Threads
+                If thread.Id = selectedid Then
+                    thread.PriorityLevel = [Enum].Parse(GetType(ThreadPriorityLevel), prioritylist2.Text)
+                    list2.SelectedItems(0).SubItems(3).Text = thread.PriorityLevel.ToString
                     Exit Sub
                 End If
             Next
@@ -209,9 +209,9 @@ Partial Public Class Form1
     Private Sub app1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles app1.SelectedIndexChanged
         Try
             Label1.Text = app1.SelectedItems(0).Text
-            Dim appthpid As Process = Process.GetProcessById(app1.SelectedItems(0).SubItems(3).Text)
-            Dim appicno As Icon = Icon.ExtractAssociatedIcon(appthpid.MainModule.FileName)
-            icn1.Image = appicno.ToBitmap
+            Dim appprocess As Process = Process.GetProcessById(app1.SelectedItems(0).SubItems(3).Text)
+            Dim appicon As Icon = Icon.ExtractAssociatedIcon(appprocess.MainModule.FileName)
+            icn1.Image = appicon.ToBitmap
         Catch ex As Exception
             Label1.Text = "N\A"
             icn1.Image = Nothing
@@ -306,7 +306,7 @@ Partial Public Class Form1
     ''' everything not yet written.
     ''' </summary>
     Private Sub savesettings()
-        Dim rcounterrrr As Integer = 0
+        Dim counter As Integer = 0
         Try
             Dim strsave As String
             Dim myreg As RegistryKey = Application.CommonAppDataRegistry
@@ -343,46 +343,46 @@ Partial Public Class Form1
                 strsave = optdel1.Checked
                 myreg.SetValue("OPT5", strsave)
                 If Not Blacklist1.Items.Count = 0 Then
-                    strsave = Blacklist1.Items(rcounterrrr).Text
-                    myreg.SetValue(rcounterrrr & "-0", strsave)
-                    strsave = Blacklist1.Items(rcounterrrr).SubItems(1).Text
-                    myreg.SetValue(rcounterrrr & "-1", strsave)
-                    strsave = Blacklist1.Items(rcounterrrr).SubItems(2).Text
-                    myreg.SetValue(rcounterrrr & "-2", strsave)
-                    strsave = Blacklist1.Items(rcounterrrr).SubItems(3).Text
-                    myreg.SetValue(rcounterrrr & "-3", strsave)
-                    strsave = Blacklist1.Items(rcounterrrr).SubItems(4).Text
-                    myreg.SetValue(rcounterrrr & "-4", strsave)
+                    strsave = Blacklist1.Items(counter).Text
+                    myreg.SetValue(counter & "-0", strsave)
+                    strsave = Blacklist1.Items(counter).SubItems(1).Text
+                    myreg.SetValue(counter & "-1", strsave)
+                    strsave = Blacklist1.Items(counter).SubItems(2).Text
+                    myreg.SetValue(counter & "-2", strsave)
+                    strsave = Blacklist1.Items(counter).SubItems(3).Text
+                    myreg.SetValue(counter & "-3", strsave)
+                    strsave = Blacklist1.Items(counter).SubItems(4).Text
+                    myreg.SetValue(counter & "-4", strsave)
                 Else
                     Exit While
                 End If
-                If Not rcounterrrr = Blacklist1.Items.Count - 1 Then
-                    rcounterrrr += 1
+                If Not counter = Blacklist1.Items.Count - 1 Then
+                    counter += 1
                 Else
                     Exit While
                 End If
             End While
             myreg = Application.CommonAppDataRegistry
             myreg = myreg.CreateSubKey("TL")
-            rcounterrrr = 0
+            counter = 0
             ' TL uses the same row-column naming for the five task columns, with OPT1 holding the
             ' confirm-before-task option.
             While True
                 strsave = taskcon1.Checked
                 myreg.SetValue("OPT1", strsave)
                 If Not Tasklist1.Items.Count = 0 Then
-                    strsave = Tasklist1.Items(rcounterrrr).Text
-                    myreg.SetValue(rcounterrrr & "-0", strsave)
-                    strsave = Tasklist1.Items(rcounterrrr).SubItems(1).Text
-                    myreg.SetValue(rcounterrrr & "-1", strsave)
-                    strsave = Tasklist1.Items(rcounterrrr).SubItems(2).Text
-                    myreg.SetValue(rcounterrrr & "-2", strsave)
-                    strsave = Tasklist1.Items(rcounterrrr).SubItems(3).Text
-                    myreg.SetValue(rcounterrrr & "-3", strsave)
-                    strsave = Tasklist1.Items(rcounterrrr).SubItems(4).Text
-                    myreg.SetValue(rcounterrrr & "-4", strsave)
-                    If rcounterrrr <> Tasklist1.Items.Count - 1 Then
-                        rcounterrrr += 1
+                    strsave = Tasklist1.Items(counter).Text
+                    myreg.SetValue(counter & "-0", strsave)
+                    strsave = Tasklist1.Items(counter).SubItems(1).Text
+                    myreg.SetValue(counter & "-1", strsave)
+                    strsave = Tasklist1.Items(counter).SubItems(2).Text
+                    myreg.SetValue(counter & "-2", strsave)
+                    strsave = Tasklist1.Items(counter).SubItems(3).Text
+                    myreg.SetValue(counter & "-3", strsave)
+                    strsave = Tasklist1.Items(counter).SubItems(4).Text
+                    myreg.SetValue(counter & "-4", strsave)
+                    If counter <> Tasklist1.Items.Count - 1 Then
+                        counter += 1
                     Else
                         Exit While
                     End If
@@ -392,35 +392,35 @@ Partial Public Class Form1
             End While
             myreg = Application.CommonAppDataRegistry
             myreg = myreg.CreateSubKey("EX")
-            rcounterrrr = 0
+            counter = 0
             ' EX, IN and DIS store one value per item, named by its index. For example, the first
             ' item is stored as "0".
-            For rcounterrrr = 0 To apmlist1.Items.Count - 1
+            For counter = 0 To apmlist1.Items.Count - 1
                 If Not apmlist1.Items.Count = 0 Then
-                    strsave = apmlist1.Items(rcounterrrr)
-                    myreg.SetValue(rcounterrrr, strsave)
+                    strsave = apmlist1.Items(counter)
+                    myreg.SetValue(counter, strsave)
                 Else
                     Exit For
                 End If
             Next
             myreg = Application.CommonAppDataRegistry
             myreg = myreg.CreateSubKey("IN")
-            rcounterrrr = 0
-            For rcounterrrr = 0 To apmlist2.Items.Count - 1
+            counter = 0
+            For counter = 0 To apmlist2.Items.Count - 1
                 If Not apmlist2.Items.Count = 0 Then
-                    strsave = apmlist2.Items(rcounterrrr)
-                    myreg.SetValue(rcounterrrr, strsave)
+                    strsave = apmlist2.Items(counter)
+                    myreg.SetValue(counter, strsave)
                 Else
                     Exit For
                 End If
             Next
             myreg = Application.CommonAppDataRegistry
             myreg = myreg.CreateSubKey("DIS")
-            rcounterrrr = 0
-            For rcounterrrr = 0 To apmlist3.Items.Count - 1
+            counter = 0
+            For counter = 0 To apmlist3.Items.Count - 1
                 If Not apmlist3.Items.Count = 0 Then
-                    strsave = apmlist3.Items(rcounterrrr)
-                    myreg.SetValue(rcounterrrr, strsave)
+                    strsave = apmlist3.Items(counter)
+                    myreg.SetValue(counter, strsave)
                 Else
                     Exit For
                 End If
@@ -759,12 +759,12 @@ Partial Public Class Form1
             ' killed.
             If Icon1.Tag.ToString.Chars(0) + Icon1.Tag.ToString.Chars(1) + Icon1.Tag.ToString.Chars(2) = "(%)" Then
                 Icon1.Tag = Icon1.Tag.ToString.Remove(0, 3)
-                Dim PRCNAMEHF As String = Process.GetProcessById(Icon1.Tag).ProcessName
-                apmlist1.Items.Remove(PRCNAMEHF)
+                Dim processname As String = Process.GetProcessById(Icon1.Tag).ProcessName
+                apmlist1.Items.Remove(processname)
             End If
-            Dim aip As Process
-            aip = Process.GetProcessById(Icon1.Tag)
-            aip.Kill()
+            Dim proc As Process
+            proc = Process.GetProcessById(Icon1.Tag)
+            proc.Kill()
         Catch ex As Exception
 
         End Try
@@ -789,9 +789,9 @@ Partial Public Class Form1
         showing = True
         Try
             If logs1.Items.Count > 0 Then
-                Dim itemsz As ListViewItem = logs1.Items(0)
-                Icon1.ShowBalloonTip(3000, itemsz.Text, itemsz.SubItems(1).Text, ToolTipIcon.Info)
-                Icon1.Tag = itemsz.SubItems(2).Text
+                Dim item As ListViewItem = logs1.Items(0)
+                Icon1.ShowBalloonTip(3000, item.Text, item.SubItems(1).Text, ToolTipIcon.Info)
+                Icon1.Tag = item.SubItems(2).Text
             Else
                 Icon1.Tag = ""
             End If
