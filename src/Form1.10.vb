@@ -75,30 +75,30 @@ Partial Public Class Form1
     Private Sub checkprocess(ByVal p As Process)
         '// CHECK PROCESS FOR  APM PROCESSING FUNCTION
         Try
-            Dim TimeT As Integer '// Total time
+            Dim PreviousT As Integer '// Time at the previous tick
             Dim TotalT As Integer '// Used to compare new and old process time
             Dim CpuUsage As Integer '// CPU Usage Of The Process
             Dim CpPercent As Integer '// CPU percent of the process
             Dim Issue As String
             Dim IsResponding As Boolean '// Is responding or not
 
-            TimeT = 0
+            PreviousT = 0
             TotalT = CInt(p.TotalProcessorTime.TotalMilliseconds)
             CpuUsage = 0
             CpPercent = 0
             Issue = Nothing
-            ' TimeT is the reading of the previous tick. A process seen for the first time only
+            ' PreviousT is the reading of the previous tick. A process seen for the first time only
             ' has its reading kept, and is checked from the next tick on.
             If Not CPtimes.ContainsKey(p.Id) Then
                 CPtimes(p.Id) = TotalT
                 Exit Sub
             End If
-            TimeT = CPtimes(p.Id)
+            PreviousT = CPtimes(p.Id)
             CPtimes(p.Id) = TotalT
             ' The difference in milliseconds over the one-second tick is divided by 10. VB "/"
             ' gives a Double, and assigning it to an Integer rounds half to even. For example,
             ' 955 ms gives 95.5, which becomes 96.
-            CpuUsage = (TotalT - TimeT) / 10
+            CpuUsage = (TotalT - PreviousT) / 10
             ' Names in the exclusion list are compared case-insensitively. Any match skips the
             ' process before its responsiveness is read.
             For I = 0 To apmlist1.Items.Count - 1

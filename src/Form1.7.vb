@@ -174,24 +174,24 @@ Partial Public Class Form1
 
 #Region "Checking For Coherency Between Both Of the Lists."
     Private Sub Timer4_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer4.Tick
-        Dim bntask As Integer
+        Dim approw As Integer
         Try
-            Dim taska As Integer = 0
-            Dim taska1 As Integer
-            Dim taska2 As Process
+            Dim row As Integer = 0
+            Dim pid As Integer
+            Dim proc As Process
             ' GetProcessById throws for an ID that no longer exists, which ends this walk at the
             ' first exited process. An empty list throws at Items(0) and reaches the same handler.
             While True
                 ' Column 1 holds the process ID as text, written by refreshprocesses.
-                taska1 = prcs1.Items(taska).SubItems(1).Text
+                pid = prcs1.Items(row).SubItems(1).Text
                 ' The row and PID are noted before the lookup, so the handler drops the ended one.
-                index1.Text = taska
-                app1.Tag = taska1
-                taska2 = Process.GetProcessById(taska1)
-                If taska = prcs1.Items.Count - 1 Then
+                index1.Text = row
+                app1.Tag = pid
+                proc = Process.GetProcessById(pid)
+                If row = prcs1.Items.Count - 1 Then
                     Exit While
                 End If
-                taska = taska + 1
+                row = row + 1
             End While
         Catch exx As Exception
             Try
@@ -199,16 +199,16 @@ Partial Public Class Form1
                 ' most one exited process is dropped per tick. The text is made an Integer, since a
                 ' String would look the row up by its key instead of its index.
                 prcs1.Items(CInt(index1.Text)).Remove()
-                bntask = 0
+                approw = 0
                 While True
                     ' Column 3 of the window list holds the owning process ID. After a removal the
                     ' index is not advanced, because the next row moves into the same position.
-                    Dim bntasks1 As Integer = app1.Items(bntask).SubItems(3).Text
-                    If bntasks1 = app1.Tag Then
-                        app1.Items(bntask).Remove()
+                    Dim apppid As Integer = app1.Items(approw).SubItems(3).Text
+                    If apppid = app1.Tag Then
+                        app1.Items(approw).Remove()
                     Else
-                        If Not bntask = app1.Items.Count - 1 Then
-                            bntask = bntask + 1
+                        If Not approw = app1.Items.Count - 1 Then
+                            approw = approw + 1
                         Else
                             Exit While
                         End If
@@ -218,14 +218,14 @@ Partial Public Class Form1
             End Try
         End Try
         ' Checking for New Processes....
-        Dim tmrtask3 As Long
-        Dim tmrtask As Array
-        tmrtask = Process.GetProcesses()
-        tmrtask3 = tmrtask.LongLength
+        Dim count As Long
+        Dim processes As Array
+        processes = Process.GetProcesses()
+        count = processes.LongLength
         Try
             ' Only the counts are compared. A refresh runs when the number of rows differs from
             ' the number of running processes.
-            If prcs1.Items.Count <> tmrtask3 Then
+            If prcs1.Items.Count <> count Then
                 Call refreshprocesses()
             Else
                 Exit Sub

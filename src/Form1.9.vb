@@ -270,33 +270,33 @@ Partial Public Class Form1
     Private Sub cleanEX()
         Try
 
-            Dim sss As Array = Process.GetProcesses
-            Dim num As Long = sss.LongLength
-            Dim fg As Integer
-            For fg = 0 To num - 1
+            Dim processes As Array = Process.GetProcesses
+            Dim count As Long = processes.LongLength
+            Dim index As Integer
+            For index = 0 To count - 1
                 ' A process that cannot be read, for example one whose MainModule this one cannot
                 ' open, is skipped and the scan goes on with the next one.
                 Try
-                    Dim proces As Process = sss.GetValue(fg)
-                    Dim pid As Integer = proces.Id
+                    Dim proc As Process = processes.GetValue(index)
+                    Dim pid As Integer = proc.Id
 
                     ' PIDs 0 and 4 and the csrss and winlogon processes are always skipped, whatever
                     ' their version data.
-                    If pid <> 4 And pid <> 0 And proces.ProcessName <> "csrss" And proces.ProcessName <> "winlogon" Then
+                    If pid <> 4 And pid <> 0 And proc.ProcessName <> "csrss" And proc.ProcessName <> "winlogon" Then
                         ' A process counts as unrecognised when its company name is empty. It also
                         ' counts when the company is not "Microsoft Corporation" and any of Comments,
                         ' FileDescription, LegalCopyright or LegalTrademarks is empty.
-                        If proces.MainModule.FileVersionInfo.CompanyName <> "Microsoft Corporation" Then
-                            If proces.MainModule.FileVersionInfo.CompanyName <> "" Then
-                                If proces.MainModule.FileVersionInfo.Comments <> "" And proces.MainModule.FileVersionInfo.FileDescription <> "" And proces.MainModule.FileVersionInfo.LegalCopyright <> "" And proces.MainModule.FileVersionInfo.LegalTrademarks <> "" Then
+                        If proc.MainModule.FileVersionInfo.CompanyName <> "Microsoft Corporation" Then
+                            If proc.MainModule.FileVersionInfo.CompanyName <> "" Then
+                                If proc.MainModule.FileVersionInfo.Comments <> "" And proc.MainModule.FileVersionInfo.FileDescription <> "" And proc.MainModule.FileVersionInfo.LegalCopyright <> "" And proc.MainModule.FileVersionInfo.LegalTrademarks <> "" Then
                                 Else
                                     ' killEX reads its target from EXtargetp, so the field has to be
                                     ' set before each call.
-                                    EXtargetp = proces
+                                    EXtargetp = proc
                                     killEX()
                                 End If
                             Else
-                                EXtargetp = proces
+                                EXtargetp = proc
                                 killEX()
                             End If
 
@@ -345,10 +345,10 @@ Partial Public Class Form1
                     logs1.Items(logs1.Items.Count - 1).SubItems.Add("- Unrecognized Process" & vbCr & "Click Here To Terminate This Process")
                     logs1.Items(logs1.Items.Count - 1).SubItems.Add(EXtargetp.Id)
                 Else
-                    Dim sec As MsgBoxResult = MsgBox(EXtargetp.ProcessName & Chr(13) & "- Unrecognized Process" & Chr(13) & Chr(13) & "Do You Want To Terminate This Process ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm !")
-                    If sec = MsgBoxResult.Yes Then
+                    Dim answer As MsgBoxResult = MsgBox(EXtargetp.ProcessName & Chr(13) & "- Unrecognized Process" & Chr(13) & Chr(13) & "Do You Want To Terminate This Process ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Confirm !")
+                    If answer = MsgBoxResult.Yes Then
                         EXtargetp.Kill()
-                    ElseIf sec = MsgBoxResult.No Then
+                    ElseIf answer = MsgBoxResult.No Then
                         Exit Sub
                     End If
                 End If
@@ -360,8 +360,8 @@ Partial Public Class Form1
                         logs1.Items(logs1.Items.Count - 1).SubItems.Add("0")
                         EXtargetp.Kill()
                     Else
-                        Dim ses As MsgBoxResult = MsgBox(EXtargetp.ProcessName & Chr(13) & Chr(13) & "- Unrecognized Process was Terminated", MsgBoxStyle.OkOnly + MsgBoxStyle.Question, "Information !")
-                        If ses = MsgBoxResult.Ok Then EXtargetp.Kill()
+                        Dim answer As MsgBoxResult = MsgBox(EXtargetp.ProcessName & Chr(13) & Chr(13) & "- Unrecognized Process was Terminated", MsgBoxStyle.OkOnly + MsgBoxStyle.Question, "Information !")
+                        If answer = MsgBoxResult.Ok Then EXtargetp.Kill()
                     End If
                 End If
             End If
@@ -373,11 +373,11 @@ Partial Public Class Form1
 
     Private Sub cleanBL()
         Try
-            Dim get22 As Integer = 0
-            Dim get3 As Integer = 0
-            Dim st As String = Nothing
-            Dim sss As Array
-            Dim rrr As Long
+            Dim index As Integer = 0
+            Dim subindex As Integer = 0
+            Dim name As String = Nothing
+            Dim processes As Array
+            Dim count As Long
             Dim proc As Process
             ' The loop reads item 0 before any check, so callers run it only when the list has at
             ' least one entry.
@@ -385,20 +385,20 @@ Partial Public Class Form1
                 ' The item text is passed to GetProcessesByName, which matches names without the
                 ' ".exe" extension. The status column is not read, so disabled entries are ended
                 ' too.
-                st = Blacklist1.Items(get22).Text()
-                sss = Process.GetProcessesByName(st)
-                rrr = sss.LongLength
-                get3 = 0
-                If Not rrr = 0 Then
+                name = Blacklist1.Items(index).Text()
+                processes = Process.GetProcessesByName(name)
+                count = processes.LongLength
+                subindex = 0
+                If Not count = 0 Then
                     Do
-                        proc = sss.GetValue(get3)
+                        proc = processes.GetValue(subindex)
                         ' A failed Kill jumps to the Catch, and the remaining names are not
                         ' processed.
                         proc.Kill()
-                        If Not get3 = rrr - 1 Then get3 += 1 Else Exit Do
+                        If Not subindex = count - 1 Then subindex += 1 Else Exit Do
                     Loop
                 End If
-                If Not get22 = Blacklist1.Items.Count - 1 Then get22 += 1 Else Exit Do
+                If Not index = Blacklist1.Items.Count - 1 Then index += 1 Else Exit Do
             Loop
         Catch ex As Exception
             MsgBox("The Following Error Occurred When Trying To Clean Black List ..." & Chr(13) & Chr(13) & ex.Message, MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error !")
