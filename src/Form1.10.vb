@@ -21,7 +21,7 @@ Partial Public Class Form1
                 Dim PArray As Array
                 Dim ArraySize As Long
                 Dim p As Process
-                PArray = Global.System.Diagnostics.Process.GetProcesses() '//  GET PROCESSES
+                PArray = Process.GetProcesses() '//  GET PROCESSES
                 ArraySize = PArray.LongLength '// GET ARRAY SIZE
                 ' The first tick after CParray is Nothing only stores the snapshot. Processes are
                 ' handed to checkprocess from the following tick, which keeps a first reading of
@@ -30,9 +30,9 @@ Partial Public Class Form1
                     CParray = PArray
                 Else
                     For index As Integer = 0 To ArraySize - 1
-                        p = DirectCast(PArray.GetValue(index), Process) '// LOOP THROUGH PROCESSES
+                        p = PArray.GetValue(index) '// LOOP THROUGH PROCESSES
                         '// DETECT CORE PROCESSES
-                        If p.Id = 0 Or p.Id = 4 Or p.ProcessName = "winlogon" Or p.ProcessName = "csrss" Or p.Id = Global.System.Diagnostics.Process.GetCurrentProcess.Id Then
+                        If p.Id = 0 Or p.Id = 4 Or p.ProcessName = "winlogon" Or p.ProcessName = "csrss" Or p.Id = Process.GetCurrentProcess.Id Then
                             '// IGNORE CORE PROCESSES
                         Else
                             CPtargetp = p
@@ -78,14 +78,12 @@ Partial Public Class Form1
             Dim PreviousT As Integer '// Time at the previous tick
             Dim TotalT As Integer '// Used to compare new and old process time
             Dim CpuUsage As Integer '// CPU Usage Of The Process
-            Dim CpPercent As Integer '// CPU percent of the process
             Dim Issue As String
             Dim IsResponding As Boolean '// Is responding or not
 
             PreviousT = 0
-            TotalT = CInt(p.TotalProcessorTime.TotalMilliseconds)
+            TotalT = p.TotalProcessorTime.TotalMilliseconds
             CpuUsage = 0
-            CpPercent = 0
             Issue = Nothing
             ' PreviousT is the reading of the previous tick. A process seen for the first time only
             ' has its reading kept, and is checked from the next tick on.
@@ -182,7 +180,7 @@ Partial Public Class Form1
                 Dim ap As String
                 ap = Nothing
                 For I = 0 To apmlist2.Items.Count - 1
-                    ap = CStr(apmlist2.Items(I))
+                    ap = apmlist2.Items(I)
                     If p.ProcessName = ap Then
                         p.Kill()
                         Exit Sub
@@ -340,7 +338,7 @@ Partial Public Class Form1
             Dim P As String
             ' The fourth column of app1 is parsed as a process id. With no selection, or if the
             ' process has gone, the call throws and the message is shown.
-            P = Process.GetProcessById(CInt(app1.SelectedItems(0).SubItems(3).Text)).ProcessName
+            P = Process.GetProcessById(app1.SelectedItems(0).SubItems(3).Text).ProcessName
             apmlist1.Items.Add(P)
         Catch ex As Exception
             MsgBox("Please Ensure That You Have Selected an Application From The Applications List and Try Again", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error !")
@@ -352,7 +350,7 @@ Partial Public Class Form1
         Try
             Dim P As String
             ' In prcs1 the process id is in the second column.
-            P = Process.GetProcessById(CInt(prcs1.SelectedItems(0).SubItems(1).Text)).ProcessName
+            P = Process.GetProcessById(prcs1.SelectedItems(0).SubItems(1).Text).ProcessName
             apmlist1.Items.Add(P)
         Catch ex As Exception
             MsgBox("Please Ensure That You Have Selected a Process From The Processes List and Try Again", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error !")
@@ -433,7 +431,7 @@ Partial Public Class Form1
         '// ADD APPLICATION TO CPU BOOST INCLUDE LIST - APPLICATIONS LIST
         Try
             Dim P As String
-            P = Process.GetProcessById(CInt(app1.SelectedItems(0).SubItems(3).Text)).ProcessName
+            P = Process.GetProcessById(app1.SelectedItems(0).SubItems(3).Text).ProcessName
             apmlist2.Items.Add(P)
         Catch ex As Exception
             MsgBox("Please Ensure That You Have Selected an Application From The Applications List and Try Again", MsgBoxStyle.Critical, "Error !")
@@ -444,7 +442,7 @@ Partial Public Class Form1
         '// ADD PROCESS TO CPU BOOST INCLUDE LIST - PROCESSES LIST
         Try
             Dim P As String
-            P = Process.GetProcessById(CInt(prcs1.SelectedItems(0).SubItems(1).Text)).ProcessName
+            P = Process.GetProcessById(prcs1.SelectedItems(0).SubItems(1).Text).ProcessName
             apmlist2.Items.Add(P)
         Catch ex As Exception
             MsgBox("Please Ensure That You Have Selected a Process From The Processes List and Try Again", MsgBoxStyle.Critical + MsgBoxStyle.OkOnly, "Error !")

@@ -11,7 +11,6 @@ Partial Public Class Form1
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Try
-            Dim j As Integer = 0
             Dim myp As Process()
             Dim idx As Integer
             Dim flen As Integer

@@ -13,7 +13,6 @@ Partial Public Class Form1
         On Error Resume Next
         If Tab1.SelectedIndex = 2 Then
             Dim allprcs As Array
-            Dim prcsnum As Integer = 0
             If Label1.Tag <> "-" Then
                 ' Only the process with the Id in ComboBox1.Tag, the one shown, is kept.
                 allprcs = Array.FindAll(Process.GetProcessesByName(Label1.Tag), AddressOf shownprocess)
@@ -178,7 +177,6 @@ Partial Public Class Form1
         Try
             Dim row As Integer = 0
             Dim pid As Integer
-            Dim proc As Process
             ' GetProcessById throws for an ID that no longer exists, which ends this walk at the
             ' first exited process. An empty list throws at Items(0) and reaches the same handler.
             While True
@@ -187,7 +185,7 @@ Partial Public Class Form1
                 ' The row and PID are noted before the lookup, so the handler drops the ended one.
                 index1.Text = row
                 app1.Tag = pid
-                proc = Process.GetProcessById(pid)
+                Process.GetProcessById(pid)
                 If row = prcs1.Items.Count - 1 Then
                     Exit While
                 End If

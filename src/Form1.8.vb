@@ -14,7 +14,6 @@ Partial Public Class Form1
     Private Sub removethreads()
         Try
             Dim proc As Process = Process.GetProcessById(ComboBox1.Tag)
-            Dim totalthrd As Long = proc.Threads.Count
             Dim threadindex As Integer = 0
             Dim rowindex As Integer = 0
             Dim rowid As Integer
@@ -225,7 +224,7 @@ Partial Public Class Form1
             path = List1.SelectedItems(0).SubItems(1).Text
             ' The path is wrapped in quotes so that folders with spaces reach explorer as a single
             ' argument. Style 1 opens a normal window with focus.
-            Shell("explorer """ & path & """", 1)
+            Shell("explorer """ & path & """", AppWinStyle.NormalFocus)
         Catch ex As Exception
             MsgBox(ex.Message + " (" + path + ")", MsgBoxStyle.Critical, "Error !")
         End Try
@@ -281,7 +280,7 @@ Partial Public Class Form1
         Icon1.Visible = False
         If option9.Checked = False Then
             ' 32 + 3 is the Question icon plus Yes/No/Cancel buttons.
-            Dim resultz As MsgBoxResult = MsgBox("Do you want to close Process Manager or minimize it ?" + Chr(13) + "[YES] - Close" + Chr(13) + "[NO] - Minimize" + Chr(13) + "[CANCEL] - Minimize and Never ask again", 32 + 3, "Confirm !")
+            Dim resultz As MsgBoxResult = MsgBox("Do you want to close Process Manager or minimize it ?" + Chr(13) + "[YES] - Close" + Chr(13) + "[NO] - Minimize" + Chr(13) + "[CANCEL] - Minimize and Never ask again", MsgBoxStyle.Question + MsgBoxStyle.YesNoCancel, "Confirm !")
             If resultz = MsgBoxResult.Cancel Then
                 minbtn1_Click(sender, e)
                 ' Once option9 is set, later exits minimize without asking.
@@ -739,7 +738,7 @@ Partial Public Class Form1
                 GoTo 2000
             End If
             If Icon1.Tag = "SHUTDOWN" Then
-                Shell("shutdown -a", 2)
+                Shell("shutdown -a", AppWinStyle.MinimizedFocus)
                 GoTo 2000
             End If
             If Icon1.Tag = "EX" Then

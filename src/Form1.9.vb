@@ -7,7 +7,6 @@ Partial Public Class Form1
     Private Sub Timer11_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer11.Tick
         ' Any exception, such as the watched process having exited, ends the tick silently.
         Try
-            Dim initial As Integer = Me.Tag
             Dim proc As Process = Process.GetProcessById(ComboBox1.Tag)
             Dim final As Long = proc.TotalProcessorTime.TotalMilliseconds
             If ComboBox1.Tag <> Nothing Then
@@ -30,13 +29,11 @@ Partial Public Class Form1
                     If difference < 66 And difference > 33 Then cpubar2.BackColor = Color.Yellow
                     If difference < 33 Then cpubar2.BackColor = Color.Green
                     Timer11.Tag = final
-                    Dim nog As Integer = 0
                     Dim lin As String = ""
                     ' One bar per two percent, rounded half to even. For example, 45 gives
                     ' Math.Round(22.5) = 22 bars.
                     Do Until lin.Length = Math.Round(difference * 0.5)
                         lin &= "|"
-                        nog += 1
                     Loop
                     ' The newest reading goes at the top of the history.
                     cpuhis1.Items.Insert(0, lin)
@@ -310,7 +307,7 @@ Partial Public Class Form1
 
             If option102.Checked = True Then
                 If option105.Checked = True Then
-                    Dim asn As MsgBoxResult = MsgBox("Congratulations !" & Chr(13) & Chr(13) & "Process Manager Has Completed Automatic Process Management", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Information !")
+                    MsgBox("Congratulations !" & Chr(13) & Chr(13) & "Process Manager Has Completed Automatic Process Management", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Information !")
                 Else
                     logs1.Items.Add("Automatic Process Management")
                     logs1.Items(logs1.Items.Count - 1).SubItems.Add("Congratulations !" & vbCr & "- APM is Complete")
@@ -319,7 +316,7 @@ Partial Public Class Form1
             Else
                 If option103.Checked = True Then
                     If option105.Checked = True Then
-                        Dim asn As MsgBoxResult = MsgBox("Congratulations !" & Chr(13) & Chr(13) & "Process Manager Has Completed Automatic Process Management", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Information !")
+                        MsgBox("Congratulations !" & Chr(13) & Chr(13) & "Process Manager Has Completed Automatic Process Management", MsgBoxStyle.OkOnly + MsgBoxStyle.Information, "Information !")
                     Else
                         logs1.Items.Add("Automatic Process Management")
                         logs1.Items(logs1.Items.Count - 1).SubItems.Add("Congratulations !" & vbCr & "- APM is Complete")
